@@ -1,0 +1,35 @@
+Imports VBLibrary
+
+Friend Class f76NovaRegra
+
+	<System.Diagnostics.DebuggerNonUserCode()> _
+	Public Sub New()
+		InitializeComponents()
+		AddHandler cmdOK.Click, AddressOf cmdOK_Click
+	End Sub
+
+	<System.Diagnostics.DebuggerNonUserCode()> _
+	Protected Overrides Sub InitializeComponents()
+		MyBase.ObjectIsInitializing = True
+		InitializeComponent()
+		MyBase.ObjectIsInitializing = False
+	End Sub
+
+	'UPGRADE_WARNING: Event cmdCancela.Click may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v80/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
+	Private Sub cmdCancela_Click() Handles cmdCancela.Click
+		' Cleared before unloading, so the values left once the dialog closes show that no rule
+		' was chosen.
+		R_sCodRegra = ""
+		R_sNomeRegra = ""
+		VB6Methods.Unload6(Me)
+	End Sub
+
+	Private Sub Form_Load() Handles MyBase.Load
+		Call setaHelpContextID(Me)
+		Call CR_s76CenterForm(Me)
+	End Sub
+	Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
+		On Error Resume Next
+
+	End Sub
+End Class

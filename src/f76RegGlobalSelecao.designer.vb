@@ -1,0 +1,200 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f76RegGlobalSelecao
+    Inherits VBLibrary.VB6Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponents()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub InitializeComponents()
+        Me.ObjectIsInitializing = True
+        InitializeComponent()
+        Me.ObjectIsInitializing = False
+    End Sub
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido por Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Ele pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(f76RegGlobalSelecao))
+        Me.Picture1 = New VBLibrary.VB6PictureBox()
+        Me.Label3 = New VBLibrary.VB6Label()
+        Me.Label4 = New VBLibrary.VB6Label()
+        Me.cmdOk = New VBLibrary.VB6CommandButton()
+        Me.cmdCancela = New VBLibrary.VB6CommandButton()
+        Me.cbRG = New VBLibrary.VB6ComboBox()
+        Me.cbRGTipo = New VBLibrary.VB6ComboBox()
+        Me.Label1 = New VBLibrary.VB6Label()
+        Me.Label2 = New VBLibrary.VB6Label()
+        CType(Me.Picture1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Picture1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Picture1
+        '
+        Me.Picture1.BackColor = System.Drawing.SystemColors.Window
+        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.FixedSingle
+        Me.Picture1.Controls.Add(Me.Label3)
+        Me.Picture1.Controls.Add(Me.Label4)
+        Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Picture1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Picture1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Picture1.Location = New System.Drawing.Point(0, 0)
+        Me.Picture1.Name = "Picture1"
+        Me.Picture1.Size = New System.Drawing.Size(291, 49)
+        Me.Picture1.TabIndex = 6
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BackColor = System.Drawing.SystemColors.Control
+        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label3.Location = New System.Drawing.Point(8, 4)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(172, 13)
+        Me.Label3.TabIndex = 7
+        Me.Label3.Text = "Seleciona Registrador Global"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.SystemColors.Control
+        Me.Label4.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label4.Location = New System.Drawing.Point(16, 24)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(250, 13)
+        Me.Label4.TabIndex = 8
+        Me.Label4.Text = "Seleciona um Reg. Global e inclui na lista do Fonte."
+        '
+        'cmdOk
+        '
+        Me.cmdOk.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdOk.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdOk.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdOk.Location = New System.Drawing.Point(117, 124)
+        Me.cmdOk.Name = "cmdOk"
+        Me.cmdOk.Size = New System.Drawing.Size(73, 22)
+        Me.cmdOk.TabIndex = 5
+        Me.cmdOk.Text = "&Continua"
+        Me.cmdOk.UseVisualStyleBackColor = False
+        '
+        'cmdCancela
+        '
+        Me.cmdCancela.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdCancela.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdCancela.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdCancela.Location = New System.Drawing.Point(197, 124)
+        Me.cmdCancela.Name = "cmdCancela"
+        Me.cmdCancela.Size = New System.Drawing.Size(73, 22)
+        Me.cmdCancela.TabIndex = 4
+        Me.cmdCancela.Text = "&Cancela"
+        Me.cmdCancela.UseVisualStyleBackColor = False
+        '
+        'cbRG
+        '
+        Me.cbRG.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbRG.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbRG.Location = New System.Drawing.Point(12, 80)
+        Me.cbRG.Name = "cbRG"
+        Me.cbRG.Size = New System.Drawing.Size(121, 21)
+        Me.cbRG.Style = VBLibrary.VBRUN.ComboBoxConstants.DropdownList
+        Me.cbRG.TabIndex = 3
+        '
+        'cbRGTipo
+        '
+        Me.cbRGTipo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbRGTipo.Enabled = False
+        Me.cbRGTipo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbRGTipo.Location = New System.Drawing.Point(156, 80)
+        Me.cbRGTipo.Name = "cbRGTipo"
+        Me.cbRGTipo.Size = New System.Drawing.Size(113, 21)
+        Me.cbRGTipo.Style = VBLibrary.VBRUN.ComboBoxConstants.DropdownList
+        Me.cbRGTipo.TabIndex = 0
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.SystemColors.Control
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.Location = New System.Drawing.Point(9, 64)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(94, 13)
+        Me.Label1.TabIndex = 2
+        Me.Label1.Text = "Registrador Global"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.SystemColors.Control
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label2.Location = New System.Drawing.Point(153, 64)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(28, 13)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Text = "Tipo"
+        '
+        'f76RegGlobalSelecao
+        '
+        Me.AcceptButton = Me.cmdOk
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.AutoSize = True
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.FixedSingle
+        Me.ClientSize = New System.Drawing.Size(291, 162)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Picture1)
+        Me.Controls.Add(Me.cmdOk)
+        Me.Controls.Add(Me.cmdCancela)
+        Me.Controls.Add(Me.cbRG)
+        Me.Controls.Add(Me.cbRGTipo)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.HelpContextID = 110404000
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Location = New System.Drawing.Point(0, 4)
+        Me.MaxButton = False
+        Me.MinButton = False
+        Me.MinimizeBox = False
+        Me.Name = "f76RegGlobalSelecao"
+        Me.Text = "Editor"
+        CType(Me.Picture1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Picture1.ResumeLayout(False)
+        Me.Picture1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents Label4 As VBLibrary.VB6Label
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents cmdOk As VBLibrary.VB6CommandButton
+    Public WithEvents cmdCancela As VBLibrary.VB6CommandButton
+    Public WithEvents cbRG As VBLibrary.VB6ComboBox
+    Public WithEvents cbRGTipo As VBLibrary.VB6ComboBox
+    Public WithEvents Label1 As VBLibrary.VB6Label
+    Public WithEvents Label2 As VBLibrary.VB6Label
+End Class
