@@ -39,6 +39,7 @@ Partial Friend Class MDIRegras
                     VisualBasic6_Support.App6.HelpFile = CR_f76SetCaminhoAjuda("CRLDR77.chm")
                     Call SetaHelpContextID(Me)
                     oResumo = New CRResMgr80.CRGerenciadorResumos
+                    oLDR = New CRLDR80.CREditorLDR(CR77LibLogin.HSIS.BDConexao)
                     With R_LdrLib.oLDR
                         Call .CR_MontaSet(CRLDR80.crEnumModoMontaSet.crNormal)
                         ' A return of 1 means stored rules need conversion; the set is closed

@@ -40,6 +40,17 @@ Module R_LdrLib
     Public R_vLDRDados() As TD_LDRSintax
 
     ''' <summary>
+    ''' An entry of the catalogue: name, description, syntax, help text and help topic.
+    ''' </summary>
+    Public Structure TD_LDRSintax
+        Dim Nome As String
+        Dim Descricao As String
+        Dim Sintaxe As String
+        Dim Ajuda As String
+        Dim HelpID As Integer
+    End Structure
+
+    ''' <summary>
     ''' Reads every row of REGRAS and saves it through oLDR into the current rule store. oLDR must
     ''' already be set, or the first With block raises and the handler below empties the target
     ''' tables. Returns True only when the loop reaches EOF without an error.

@@ -24,6 +24,33 @@ Friend Class f76NovaRegra
 		VB6Methods.Unload6(Me)
 	End Sub
 
+	Private Sub cmdOK_Click()
+		If Trim(txCodRegra.Text) = "" Then
+			CR77Lib.oErr.CR_Msg(83, 16, "Crítica")
+			txCodRegra.SetFocus()
+			Exit Sub
+		End If
+		If Trim(txDenom.Text) = "" Then
+			CR77Lib.oErr.CR_Msg(84, 16, "Crítica")
+			txDenom.SetFocus()
+			Exit Sub
+		End If
+		' Refuses a code that is already stored (CR_PESQ_EDIT finds it: CR_oRetorno = 0).
+		With oLDR
+			.CR_aCodRegra = UCase(Trim(txCodRegra.Text))
+			.CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_EDIT)
+			If .CR_oRetorno = 0 Then
+				CR77Lib.oErr.CR_Msg(85, 16, "Crítica")
+				txCodRegra.SetFocus()
+				Exit Sub
+			End If
+		End With
+		R_sCodRegra = UCase(Trim(txCodRegra.Text))
+		R_sNomeRegra = txDenom.Text
+		R_iTipo = IIf(chkTipo.CheckState = System.Windows.Forms.CheckState.Checked, 1, 0)
+		VB6Methods.Unload6(Me)
+	End Sub
+
 	Private Sub Form_Load() Handles MyBase.Load
 		Call setaHelpContextID(Me)
 		Call CR_s76CenterForm(Me)

@@ -556,12 +556,10 @@ ExportaRegra:
 
     Private Sub mnuArqImport_Click() Handles mnuArqImport.Click
 
-        With CR77Lib
             'Check Privilege
-            If Not .CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
+            If Not CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
                 Exit Sub
             End If
-        End With
 
         If fChkStatus() Then
             Me.MousePointer = 11
@@ -573,9 +571,8 @@ ExportaRegra:
 
     Private Sub mnuArqImprimir_Click() Handles mnuArqImprimir.Click
 
-        With CR77Lib
             'Check Privilege
-            If .CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
+            If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
                 If lfEdicao Then
                     If CR77Lib.oErr.CR_Msg(90, 36, "Aviso") = vbYes Then
                         Call mnuArqsalvar_click()
@@ -583,14 +580,12 @@ ExportaRegra:
                 End If
                 f76RegraImpressao.Show(0, Nothing)
             End If
-        End With
     End Sub
 
     Private Sub mnuArqNova_Click() Handles mnuArqNova.Click
         Me.MousePointer = 11
-        With CR77Lib
             'Check Privilege
-            If .CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_INCLUIR, 0) Then
+            If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_INCLUIR, 0) Then
                 If Not fChkStatus() Then Exit Sub
 
                 'limpa a tela de edição
@@ -615,12 +610,180 @@ ExportaRegra:
                 End If
 
             End If
-        End With
         Me.MousePointer = 0
     End Sub
 
     Private Sub mnuArqSair_Click() Handles mnuArqSair.Click
         VBLibrary.VB6Methods.Unload6(Me)
+    End Sub
+
+    Private Sub mnuArqsalvar_click()
+
+        On Error GoTo TrataErro
+
+        'Check Privilege
+        If Not CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
+            'nao gravou: quem chamou le CR_oRetorno
+            oLDR.CR_oRetorno = 1
+            Exit Sub
+        End If
+
+        Me.MousePointer = 11
+        With oLDR
+            .CR_aCodRegra = UCase(txtCodRegra.Text)
+            .CR_aDescricao = txtNomeRegra.Text
+            .CR_aTipo = R_iTipo
+            .CR_aHeader = R_fMontaHeader()
+            .CR_aFonte = txtFonte.Text
+            .CR_Salva(1)
+            If .CR_oRetorno = 0 Then
+                lfOperOk = -CR77Lib.oAudit.CR_Registra(IIf(lfInclui, "Inclusão de Regras", "Alteração de Regras") & "/" & _
+                                "Regra: " & .CR_aCodRegra)
+                lfEdicao = False
+                lfInclui = False
+                Call pTBSetSalva(False)
+            End If
+        End With
+Fim:
+        Me.MousePointer = 0
+        Exit Sub
+
+TrataErro:
+        Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Gravação da Regra")
+        oLDR.CR_oRetorno = 1
+        Resume Fim
+
+    End Sub
+
+    Private Sub mnuArqExcluir_Click()
+
+        On Error GoTo TrataErro
+
+        'Check Privilege
+        If Not CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EXCLUIR, 0) Then
+            Exit Sub
+        End If
+
+        If CR77Lib.oErr.CR_Msg(86, 292, "Exclusão") <> vbYes Then Exit Sub
+
+        Me.MousePointer = 11
+        With oLDR
+            .CR_aCodRegra = UCase(txtCodRegra.Text)
+            .CR_Exclui()
+            If .CR_oRetorno = 0 Then
+                lfOperOk = -CR77Lib.oAudit.CR_Registra("Exclusão de Regras" & "/" & _
+                                "Regra: " & .CR_aCodRegra)
+            End If
+        End With
+
+        'limpa a tela de edição
+        Call sLimpaTela()
+        lfEdicao = False
+        lfInclui = False
+        lfTraduzido = True
+        Call pTBSetSalva(False)
+Fim:
+        Me.MousePointer = 0
+        Exit Sub
+
+TrataErro:
+        Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Exclusão da Regra")
+        Resume Fim
+
+    End Sub
+
+    Private Sub mnuArqTradTotal_Click()
+
+        On Error GoTo TrataErro
+
+        Dim lwArq As Short
+        Dim lwValor As Single
+        Dim lwIndice As Integer
+        Dim lwErros As Integer
+        Dim lwContaReg As Integer
+        Dim lwLinha As String
+
+        'se a regra esta editada e nao traduzida/salva, pergunta antes
+        If Not fChkStatus() Then Exit Sub
+
+        'arquivo de resultado lido por f76Resumo
+        lwArq = VBLibrary.VB6FileMethods.FreeFile6(0)
+        VBLibrary.VB6FileMethods.FileOpen6(lwArq, CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CStr(CR77LibLogin.HSIS.NroEstacao) & ".RES", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        Me.MousePointer = 11
+
+        'calcula o numero de registros e monta SET das Regras
+        lwContaReg = oLDR.CR_CalcNroRegs()
+        If lwContaReg > 0 Then oLDR.CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_INI_SEQ)
+        If lwContaReg = 0 Or oLDR.CR_oRetorno <> 0 Then
+            Call R_sWriteStatus("** Encerrado por erro!", lwArq)
+            CR77Lib.oErr.CR_Msg("94", "64", "Tradução Total")
+            GoTo lb_Fim
+        End If
+
+        lwValor = 100 / lwContaReg
+
+        'dispara barra de progresso
+        Me.MousePointer = 0
+        With CR77Lib.oProgresso
+            .CR_iPermiteInterromper = True
+            .CR_iTituloJanela = "Tradução Total"
+            .CR_iTituloProcesso = "Inicialização"
+            CR77Lib.I_iProcessoCancelado = -.CR_SetProgresso("Carregando...", 0)
+        End With
+
+        lwIndice = 0
+        lwErros = 0
+        Do While oLDR.CR_oRetorno = 0
+            With CR77Lib.oProgresso
+                .CR_iTituloProcesso = "Traduzindo..."
+                CR77Lib.I_iProcessoCancelado = -.CR_SetProgresso("Regra: " + oLDR.CR_aCodRegra, lwIndice * lwValor)
+            End With
+            VBLibrary.VB6Methods.DoEvents6()
+            If CR77Lib.I_iProcessoCancelado Then
+                Call R_sWriteStatus("** Processo cancelado pelo usuário!", lwArq)
+                GoTo lb_Fim
+            End If
+
+            'traduz a regra carregada
+            lwLinha = oLDR.CR_aCodRegra & " - " & oLDR.CR_aDescricao & ": "
+            oLDR.CR_Traduz()
+            If oLDR.CR_oRetorno Then
+                lwErros = lwErros + 1
+                lwLinha = lwLinha & "Erro na linha " & oLDR.CR_iNroLinErro & ": " & oLDR.CR_aMsgErro
+            Else
+                lwLinha = lwLinha & "OK"
+            End If
+            Call R_sWriteStatus(lwLinha, lwArq)
+            lwIndice = lwIndice + 1
+
+            Call oLDR.CR_LeProximo()
+        Loop
+
+        Call R_sWriteStatus("** " & lwIndice & " regra(s) traduzida(s), " & lwErros & " com erro.", lwArq)
+
+lb_Fim:
+        On Error Resume Next
+        'termina progresso e exibe o resumo
+        Call CR77Lib.oProgresso.CR_Termina()
+        VBLibrary.VB6FileMethods.FileClose6(lwArq)
+        Me.MousePointer = 0
+        f76Resumo.Show(1, Nothing)
+        Exit Sub
+
+TrataErro:
+        Call R_sWriteStatus("*** Encerrado por erro", lwArq)
+        Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Tradução Total")
+        Resume lb_Fim
+
+    End Sub
+
+    Private Sub mnuArqAltTipo_Click()
+        'alterna entre Vinculado (0) e Independente (1)
+        R_iTipo = IIf((R_iTipo = 0), 1, 0)
+        lblTipo.Caption = IIf((R_iTipo = 0), "Vinculado", "Independente")
+        lfEdicao = True
+        Call pTBSetSalva(lfEdicao)
+        lfTraduzido = False
     End Sub
 
     Private Sub mnuEdColar_Click() Handles mnuEdColar.Click
@@ -975,6 +1138,87 @@ ExportaRegra:
         lfEdicao = True
         Call pTBSetSalva(lfEdicao)
         lfTraduzido = False
+
+    End Sub
+
+    Private Sub Toolbar_ButtonClick(ByVal Button As VBLibrary.VB6ToolbarButton)
+
+        On Error GoTo TrataErro
+
+        Select Case Button.Key
+            Case "SAI"
+                Call mnuArqSair_Click()
+            Case "IMPRIME"
+                Call mnuArqImprimir_Click()
+            Case "TRADUZTODAS"
+                Call mnuArqTradTotal_Click()
+            Case "IMPORTA"
+                Call mnuArqImport_Click()
+            Case "EXPORTA"
+                Call mnuArqExport_Click()
+            Case "NOVA"
+                Call mnuArqNova_Click()
+            Case "ABRE"
+                Call mnuArqAbrir_Click()
+            Case "SALVA"
+                Call mnuArqsalvar_click()
+            Case "CORTA"
+                Call mnuEdCortar_Click()
+            Case "COPIA"
+                Call mnuEdCopiar_Click()
+            Case "COLA"
+                Call mnuEdColar_Click()
+            Case "LOCALIZA"
+                Call mnuEDLocaliz_Click()
+            Case "CMD"
+                Call mnuVisComandos_Click()
+            Case "REGINT"
+                Call mnuVisRegInt_Click()
+            Case "VAR"
+                Call mnuVisVariaveis_Click()
+            Case "RUB"
+                Call mnuVisRubricas_Click()
+            Case "RGLOBAL"
+                Call mnuVisRGlobais_Click()
+            Case "TAB"
+                Call mnuVisTabelas_click()
+            Case "TRADUZ"
+                'traduz a regra da tela
+                Me.MousePointer = 11
+                lfTraduzido = False
+                With oLDR
+                    .CR_aCodRegra = UCase(txtCodRegra.Text)
+                    .CR_aDescricao = txtNomeRegra.Text
+                    .CR_aTipo = R_iTipo
+                    .CR_aHeader = R_fMontaHeader()
+                    .CR_aFonte = txtFonte.Text
+                    .CR_Traduz()
+                    Me.MousePointer = 0
+                    If .CR_oRetorno Then
+                        R_iNroLin = .CR_iNroLinErro
+                        Call CR77Lib.oErr.CR_ExibeErros(0, "Erro na linha " & R_iNroLin & ": " & .CR_aMsgErro, 16, "Tradução", 0)
+                    Else
+                        lfTraduzido = True
+                        Call CR77Lib.oErr.CR_Msg(88, 64, "Tradução")
+                    End If
+                End With
+            Case "CALC"
+                Call WinApi.Calculadora()
+            Case "AJUDA"
+                Call mnuAjudaObtem_Click()
+            Case "GRAVATELA"
+                'grava a tela (tamanho do editor)
+                Call sTamTelaEditor(0)
+        End Select
+Fim:
+        Exit Sub
+
+TrataErro:
+        Me.MousePointer = 0
+        Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Editor de Regras")
+        'fChkStatus e QueryUnload leem CR_oRetorno depois do TRADUZ
+        oLDR.CR_oRetorno = 1
+        Resume Fim
 
     End Sub
 

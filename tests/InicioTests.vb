@@ -1,0 +1,84 @@
+''' <summary>Job 1: the start of the module, its access privilege and its end.</summary>
+Public Class InicioTests
+    Inherits Sessao
+
+    <Fact>
+    Public Sub ComAcessoMostraVersaoEAbreOEditor()
+        Ui.Roda(Sub()
+                    Assert.StartsWith("Versão: 800.", MDI.stBar_Panel2.Text)
+                    Assert.True(MDI.mnuRegras.Enabled)
+                    Assert.True(Editor.Visible)
+                    Assert.Same(MDI, Editor.MdiParent)
+                    Assert.Equal("ADMIN", CR77LibLogin.HSIS.UsrNome)
+                    Assert.Equal("000", CR77LibLogin.HSIS.CodEmpresa)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SairPerguntaAntesDeEncerrar()
+        Ui.Roda(Sub() Editor.mnuArqSair.PerformClick())
+        Ui.RespondeMsg(DialogResult.No)
+        Ui.Roda(Sub() MDI.mnuArqOpc(3).PerformClick())
+        Assert.Equal(CR77Lib.oErr.CR_Texto(78), Ui.Mensagens.Single())
+        Ui.RespondeMsg(DialogResult.Yes)
+        Ui.Roda(Sub() MDI.mnuArqOpc(3).PerformClick())
+        Assert.True(Ui.Le(Function() Application.OpenForms.Count = 0))
+    End Sub
+
+    <Fact>
+    Public Sub SegundaCopiaOuLinhaDeComandoIncompletaSaoRecusadas()
+        Ui.RespondeMsg(DialogResult.OK)
+        Assert.False(Ui.Le(Function() CR77LibLogin.CR_f77Inicializa(True, "ADMIN 1 000", 76)))
+        Assert.Equal(CR77Lib.oErr.CR_Texto(82), Ui.Mensagens.Single())
+        Ui.RespondeMsg(DialogResult.OK)
+        Assert.False(Ui.Le(Function() CR77LibLogin.CR_f77Inicializa(False, "ADMIN", 76)))
+        Assert.Equal(CR77Lib.oErr.CR_Texto(76), Ui.Mensagens.Single())
+    End Sub
+End Class
+
+''' <summary>Job 1: a user without the access privilege, and one the module does not know.</summary>
+Public Class InicioSemAcessoTests
+    Inherits Sessao
+
+    Public Sub New()
+        MyBase.New(Nothing, False)
+    End Sub
+
+    <Fact>
+    Public Sub SemPrivilegioDeAcessoDesabilitaRegras()
+        Banco("INSERT INTO SEG_PRIVILEGIO VALUES ('ADMIN', 76, 'NSSS')")
+        Abre()
+        Ui.Roda(Sub()
+                    Assert.False(MDI.mnuRegras.Enabled)
+                    Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is f76RegraEditor)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UsuarioSemCadastroNoModuloFechaOModulo()
+        Ui.RespondeMsg(DialogResult.Yes)
+        Abre()
+        Assert.True(Ui.Le(Function() Application.OpenForms.Count = 0))
+    End Sub
+End Class
+
+''' <summary>Job 2: rules of the earlier version are converted at the first start.</summary>
+Public Class ConversaoTests
+    Inherits Sessao
+
+    Public Sub New()
+        MyBase.New("SSSS", False)
+    End Sub
+
+    <Fact>
+    Public Sub RegrasAntigasSaoConvertidasEAbrem()
+        Banco("INSERT INTO REGRAS VALUES ('R001', 'Salário', 'VALOR = 1'), ('R002', 'Desconto', NULL)")
+        Abre()
+        Assert.Equal(2L, Campo("SELECT COUNT(*) AS v FROM REM_REGRA"))
+        AbreRegra("R001")
+        Ui.Roda(Sub()
+                    Assert.Equal("Salário", Editor.txtNomeRegra.Text)
+                    Assert.Equal("VALOR = 1", Editor.txtFonte.Text)
+                End Sub)
+    End Sub
+End Class

@@ -1,0 +1,11 @@
+''' <summary>
+''' Runs the tests the way the main menu runs the module: the session (user, station, company) is
+''' on this process's command line, and xunit's console runner runs inside this same process.
+''' </summary>
+Module Programa
+    Function Main() As Integer
+        Dim pasta As String = AppDomain.CurrentDomain.BaseDirectory
+        Return AppDomain.CurrentDomain.ExecuteAssembly(IO.Path.Combine(pasta, "xunit.console.exe"), _
+            New String() {Reflection.Assembly.GetExecutingAssembly().Location, "-noappdomain", "-parallel", "none"})
+    End Function
+End Module
