@@ -6,6 +6,6 @@ Module Programa
     Function Main() As Integer
         Dim pasta As String = AppDomain.CurrentDomain.BaseDirectory
         Return AppDomain.CurrentDomain.ExecuteAssembly(IO.Path.Combine(pasta, "xunit.console.exe"), _
-            New String() {Reflection.Assembly.GetExecutingAssembly().Location, "-noappdomain", "-parallel", "none"})
+            (Reflection.Assembly.GetExecutingAssembly().Location & " -noappdomain -parallel none " & Environ("FILTRO")).Trim().Split(" "c))
     End Function
 End Module

@@ -52,27 +52,51 @@ Public MustInherit Class Sessao
     Protected Shared Sub AbreRegra(ByVal codigo As String)
         Ui.Roda(Sub()
                     Editor.txtCodRegra.Text = codigo
-                    Editor.cmdBusca.PerformClick()
+                    Dispara(Editor.txtCodRegra, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
                 End Sub)
     End Sub
 
     ''' <summary>Clicks the editor's toolbar button with that key.</summary>
     Protected Shared Sub Botao(ByVal chave As String)
-        Ui.Roda(Sub()
-                    For Each b As ToolStripItem In Editor.Toolbar_Control.Items
-                        If CStr(b.Tag).Contains(vbCr & chave & vbLf) Then b.PerformClick()
-                    Next
-                End Sub)
+        Ui.Roda(Sub() Botao0(chave))
     End Sub
 
-    ''' <summary>Closes every window without asking, as at the end of a session.</summary>
+    ''' <summary>The same, from a step already on the UI thread.</summary>
+    Friend Shared Sub Botao0(ByVal chave As String)
+        For Each b As ToolStripItem In Editor.Toolbar_Control.Items
+            If CStr(b.Tag).Contains(vbCr & chave & vbLf) Then b.PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>The items of a VB6 list or combo box.</summary>
+    Friend Shared Function Lista(ByVal l As Object) As String()
+        Return Enumerable.Range(0, l.ListCount).Select(Function(i) CStr(l.List(i))).ToArray()
+    End Function
+
+    ''' <summary>Raises a control's event as Windows Forms does (OnKeyDown, OnKeyPress, OnDoubleClick...).</summary>
+    Friend Shared Sub Dispara(ByVal c As Control, ByVal metodo As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Chooses the row with that code in a picklist's dialog.</summary>
+    Friend Shared Sub Escolhe(ByVal f As Form, ByVal codigo As String)
+        Dim lv As ListView = Ui.Ctl(f, "lvItens")
+        For Each item As ListViewItem In lv.Items
+            item.Selected = (item.Text = codigo)
+        Next
+        Ui.Ctl(f, "cmdOK").PerformClick()
+    End Sub
+
+    ''' <summary>Closes every window, leaving unsaved changes, as at the end of a session.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Aceita = True
         Ui.Roda(Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
-                        f.Dispose()
+                        If Not f.IsDisposed Then f.Close()
                     Next
                     CR77Lib.I_ProcGeracaoAtivo = 0
                     CR77Lib.I_ModBloqInatRestAcesso = False
                 End Sub)
+        Ui.Aceita = False
     End Sub
 End Class

@@ -13,6 +13,8 @@ Friend Module Ui
     Private inesperado As String
     ''' <summary>Texts of the message boxes answered during the last step.</summary>
     Public Mensagens As New List(Of String)
+    ''' <summary>While set, a question nobody answers gets No (Yes to end the module) instead of failing the step.</summary>
+    Public Aceita As Boolean
 
     Private Sub Inicia()
         If alvo IsNot Nothing Then Return
@@ -46,7 +48,7 @@ Friend Module Ui
                                                            erro = ex
                                                        End Try
                                                    End Sub))
-        If Not r.AsyncWaitHandle.WaitOne(180000) Then Throw New TimeoutException("passo não terminou")
+        If Not r.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("passo não terminou")
         Dim sobra As Integer = respostas.Count
         respostas.Clear()
         If erro IsNot Nothing Then Throw New Exception(erro.ToString())
@@ -79,17 +81,24 @@ Friend Module Ui
     Private Sub Verifica(ByVal sender As Object, ByVal e As EventArgs)
         vistos.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.Modal AndAlso f.Visible AndAlso Not vistos.Contains(f) Then
+            If Not f.IsDisposed AndAlso f.Modal AndAlso f.Visible AndAlso Not vistos.Contains(f) Then
                 vistos.Add(f)
                 Dim texto = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 If texto IsNot Nothing Then Mensagens.Add(CStr(texto.GetValue(f)))
                 If respostas.Count > 0 Then
-                    Try
-                        respostas.Dequeue()(f)
-                    Catch ex As Exception
-                        inesperado = f.Text & ": " & ex.Message
-                        f.Close()
-                    End Try
+                    ' Answered from the message loop, not from this tick, so that the dialogs the
+                    ' answer opens are seen by the ticks of their own loops.
+                    Dim acao = respostas.Dequeue()
+                    alvo.BeginInvoke(New MethodInvoker(Sub()
+                                                           Try
+                                                               acao(f)
+                                                           Catch ex As Exception
+                                                               inesperado = f.Text & ": " & ex.ToString()
+                                                               f.Close()
+                                                           End Try
+                                                       End Sub))
+                ElseIf Aceita Then
+                    f.DialogResult = If(f.Text = "Encerramento", DialogResult.Yes, DialogResult.No)
                 Else
                     inesperado = f.Text & If(texto IsNot Nothing, ": " & CStr(texto.GetValue(f)), "")
                     f.Close()
