@@ -54,7 +54,6 @@ Public Module WinApi
         janelaAjuda.Controls("txtTexto").Text = "Não há visualizador de ajuda (CHM) neste sistema." & vbCrLf & vbCrLf &
             "Arquivo de ajuda: " & pszFile & vbCrLf & "Tópico: " & dwData & vbCrLf & "Comando: " & uCommand
         janelaAjuda.Show()
-        janelaAjuda.Activate()
         Return janelaAjuda.Handle.ToInt32()
     End Function
 

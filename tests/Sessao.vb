@@ -21,6 +21,7 @@ Public MustInherit Class Sessao
     Protected Sub New(Optional ByVal privilegios As String = "SSSS", Optional ByVal inicia As Boolean = True)
         Banco("DELETE FROM REM_REGRA_FONTE; DELETE FROM REM_REGRA; DELETE FROM REGRAS; DELETE FROM RUBRICA; " &
             "DELETE FROM REGINTERNO; DELETE FROM TABELA_HEADER; DELETE FROM SEG_PRIVILEGIO")
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Mitadex", False)
         If privilegios IsNot Nothing Then Banco("INSERT INTO SEG_PRIVILEGIO VALUES ('ADMIN', 76, @p0)", privilegios)
         If inicia Then Abre()
     End Sub
@@ -78,6 +79,13 @@ Public MustInherit Class Sessao
         GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
+    ''' <summary>Gives the file dialog (open or save) a file name and accepts it.</summary>
+    Friend Shared Sub EscolheArquivo(ByVal f As Form, ByVal caminho As String)
+        Dim todos = Ui.Todos(f)
+        todos.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = caminho
+        todos.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+    End Sub
+
     ''' <summary>Chooses the row with that code in a picklist's dialog.</summary>
     Friend Shared Sub Escolhe(ByVal f As Form, ByVal codigo As String)
         Dim lv As ListView = Ui.Ctl(f, "lvItens")
@@ -93,6 +101,9 @@ Public MustInherit Class Sessao
         Ui.Roda(Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
                         If Not f.IsDisposed Then f.Close()
+                    Next
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        f.Dispose()    ' a dialog that was hidden, not unloaded (f76Localizar)
                     Next
                     CR77Lib.I_ProcGeracaoAtivo = 0
                     CR77Lib.I_ModBloqInatRestAcesso = False

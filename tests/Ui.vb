@@ -40,15 +40,18 @@ Friend Module Ui
         inesperado = Nothing
         Mensagens.Clear()
         Dim erro As Exception = Nothing
-        Dim r = alvo.BeginInvoke(New MethodInvoker(Sub()
-                                                       Try
-                                                           passo()
-                                                           Application.DoEvents()
-                                                       Catch ex As Exception
-                                                           erro = ex
-                                                       End Try
-                                                   End Sub))
-        If Not r.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("passo não terminou")
+        Dim fim As New ManualResetEvent(False)
+        alvo.BeginInvoke(New MethodInvoker(Sub()
+                                               Try
+                                                   passo()
+                                                   Application.DoEvents()
+                                               Catch ex As Exception
+                                                   erro = ex
+                                               Finally
+                                                   fim.Set()
+                                               End Try
+                                           End Sub))
+        If Not fim.WaitOne(60000) Then Throw New TimeoutException("passo não terminou")
         Dim sobra As Integer = respostas.Count
         respostas.Clear()
         If erro IsNot Nothing Then Throw New Exception(erro.ToString())
@@ -72,6 +75,15 @@ Friend Module Ui
     Public Sub RespondeMsg(ByVal botao As DialogResult)
         Responde(Sub(f) f.DialogResult = botao)
     End Sub
+
+    ''' <summary>Every control of a form, however deep.</summary>
+    Public Function Todos(ByVal c As Control) As List(Of Control)
+        Todos = New List(Of Control)
+        For Each x As Control In c.Controls
+            Todos.Add(x)
+            Todos.AddRange(Ui.Todos(x))
+        Next
+    End Function
 
     ''' <summary>Finds a control of a form by name, however deep.</summary>
     Public Function Ctl(ByVal f As Control, ByVal nome As String) As Object
