@@ -82,3 +82,44 @@ Public Class ConversaoTests
                 End Sub)
     End Sub
 End Class
+
+''' <summary>Job 28: the lock after the minutes without input, and the login that unlocks it.</summary>
+Public Class BloqueioTests
+    Inherits Sessao
+
+    Private Shared Function Espera(ByVal condicao As Func(Of Boolean), ByVal segundos As Integer) As Boolean
+        Dim limite = Now.AddSeconds(segundos)
+        Do Until condicao() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+        Return condicao()
+    End Function
+
+    ''' <summary>Moves the pointer over the module's window: input that the program sees.</summary>
+    Private Shared Sub MoveOMouse()
+        Dim centro = MDI.RectangleToScreen(MDI.ClientRectangle).Location + New Drawing.Size(200, 200)
+        For Each x In {0, 20}
+            Process.Start("xdotool", "mousemove " & centro.X + x & " " & centro.Y).WaitForExit()
+            Application.DoEvents()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub InatividadeBloqueiaELoginDesbloqueia()
+        CR77Lib.I_TempoMaxInatividade = 1
+        Ui.Responde(Sub(f)
+                        Ui.Ctl(f, "txtSenha").Text = "admin"
+                        Ui.Ctl(f, "cmdOK").PerformClick()
+                    End Sub)
+        Ui.Roda(Sub()
+                    Assert.True(Espera(Function() Not Editor.Enabled, 75))
+                    Assert.False(MDI.mnuArqOpc(3).Enabled)
+                    MoveOMouse()
+                    Assert.True(Espera(Function() Editor.Enabled, 10))
+                    Assert.True(MDI.mnuArqOpc(3).Enabled)
+                    Assert.False(CR77Lib.I_ModBloqInatRestAcesso)
+                End Sub)
+        CR77Lib.I_TempoMaxInatividade = 0
+    End Sub
+End Class

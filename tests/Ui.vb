@@ -51,7 +51,7 @@ Friend Module Ui
                                                    fim.Set()
                                                End Try
                                            End Sub))
-        If Not fim.WaitOne(60000) Then Throw New TimeoutException("passo não terminou")
+        If Not fim.WaitOne(120000) Then Throw New TimeoutException("passo não terminou")
         Dim sobra As Integer = respostas.Count
         respostas.Clear()
         If erro IsNot Nothing Then Throw New Exception(erro.ToString())
