@@ -54,7 +54,7 @@ Module CR77Lib
     ''' Versão do módulo: a geração (HSIS.VERSAO) seguida da versão do programa.
     ''' </summary>
     Public Sub VersaoAtualModulos()
-        gVersaoLicenca = HSIS.VERSAO & "." & My.Application.Info.Version.ToString()
+        gVersaoLicenca = HSIS.VERSAO & "." & My.Application.Info.Version.ToString(2)
     End Sub
 
     Friend Function LeConfig(ByVal pChave As String, ByVal pPadrao As String) As String
