@@ -1014,8 +1014,6 @@ Partial Class f76RegraEditor
         'f76RegraEditor
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.AutoSize = True
-        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.ClientSize = New System.Drawing.Size(598, 384)
         Me.Controls.Add(Me.Toolbar_Control)
         Me.Controls.Add(Me.Toolbar)

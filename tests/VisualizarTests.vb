@@ -144,14 +144,15 @@ Public Class VisualizarTests
         Ui.Roda(Sub()
                     Editor.mnuOpcFontes.PerformClick()
                     Editor.mnuOpcVideoR.PerformClick()
+                    Editor.Width = 9000
                     Botao0("GRAVATELA")
-                    Assert.Equal(CStr(Editor.Width), Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Mitadex\777\Editor", "Largura", ""))
                     Editor.mnuArqSair.PerformClick()
                 End Sub)
         Ui.Roda(Sub()
                     MDI.mnuRegras.PerformClick()
                     Assert.True(Editor.mnuOpcVideoR.Checked)
                     Assert.Equal(14.0F, Editor.txtFonte.FontSize)
+                    Assert.Equal(9000.0F, Editor.Width)
                 End Sub)
     End Sub
 
