@@ -24,8 +24,6 @@ Namespace CRLDR80
 
         Private ReadOnly cn As ADODB.Connection
         Private codSeq As String            ' the rule the sequence (CR_PESQ_INI_SEQ, CR_LeProximo) stands on
-        Private traduzido As String         ' code, header and source of the last good translation...
-        Private objeto As String            ' ...and its object text
         Private ReadOnly achados As New List(Of String)
         Private Const SelRegra = "SELECT r.regCodRegra, r.regDenominacao, r.regTipo, f.regHeader, f.regFonte " &
             "FROM REM_REGRA r LEFT JOIN REM_REGRA_FONTE f ON f.regCodRegra = r.regCodRegra "
@@ -74,18 +72,15 @@ Namespace CRLDR80
             Return CInt(cn.Execute("SELECT COUNT(*) AS n FROM " & tabela).Fields("n").Value)
         End Function
 
-        ''' <summary>Stores the current fields: a new code inserts the rule, a known one is replaced. The stored
-        ''' object is kept while header and source stay the same, else it becomes the last translation's (if of
-        ''' this very text) or none.</summary>
+        ''' <summary>Stores the current fields: a new code inserts the rule, a known one is replaced (its object
+        ''' text stays until the next translation).</summary>
         Public Sub CR_Salva(modo As Short)
             CR_oRetorno = 1
             cn.Execute("INSERT INTO REM_REGRA (regCodRegra, regDenominacao, regTipo) VALUES (@p0, @p1, @p2) " &
                        "ON CONFLICT (regCodRegra) DO UPDATE SET regDenominacao = EXCLUDED.regDenominacao, regTipo = EXCLUDED.regTipo; " &
-                       "INSERT INTO REM_REGRA_FONTE AS f (regCodRegra, regHeader, regFonte, regObjeto) VALUES (@p0, @p3, @p4, @p5) " &
-                       "ON CONFLICT (regCodRegra) DO UPDATE SET regHeader = EXCLUDED.regHeader, regFonte = EXCLUDED.regFonte, " &
-                       "regObjeto = CASE WHEN f.regHeader IS NOT DISTINCT FROM EXCLUDED.regHeader AND f.regFonte IS NOT DISTINCT FROM EXCLUDED.regFonte " &
-                       "THEN f.regObjeto ELSE EXCLUDED.regObjeto END",
-                       CR_aCodRegra, CR_aDescricao, CR_aTipo, CR_aHeader, CR_aFonte, If(traduzido = Chave(), objeto, Nothing))
+                       "INSERT INTO REM_REGRA_FONTE (regCodRegra, regHeader, regFonte) VALUES (@p0, @p3, @p4) " &
+                       "ON CONFLICT (regCodRegra) DO UPDATE SET regHeader = EXCLUDED.regHeader, regFonte = EXCLUDED.regFonte",
+                       CR_aCodRegra, CR_aDescricao, CR_aTipo, CR_aHeader, CR_aFonte)
             CR_oRetorno = 0
         End Sub
 
@@ -96,10 +91,6 @@ Namespace CRLDR80
                           "DELETE FROM REM_REGRA WHERE regCodRegra = @p0 RETURNING regCodRegra", CR_aCodRegra).EOF Then Return
             CR_oRetorno = 0
         End Sub
-
-        Private Function Chave() As String
-            Return CR_aCodRegra & vbNullChar & CR_aHeader & vbNullChar & CR_aFonte
-        End Function
 
         ''' <summary>Translates the current fields: every Se / Caso / Exec block (first word of a line) must be closed by
         ''' a line starting with Fim. On success CR_oRetorno 0 and the object text is stored when the rule exists;
@@ -127,9 +118,7 @@ Namespace CRLDR80
                 If bloco IsNot Nothing Then abertos.Add(New KeyValuePair(Of String, Integer)(bloco, i))
             Next
             If abertos.Count > 0 Then Falha(abertos(0).Value, "Bloco '" & abertos(0).Key & "' sem 'Fim'") : Return
-            objeto = obj.ToString()
-            traduzido = Chave()
-            cn.Execute("UPDATE REM_REGRA_FONTE SET regObjeto = @p1 WHERE regCodRegra = @p0", CR_aCodRegra, objeto)
+            cn.Execute("UPDATE REM_REGRA_FONTE SET regObjeto = @p1 WHERE regCodRegra = @p0", CR_aCodRegra, obj.ToString())
             CR_oRetorno = 0
         End Sub
 
