@@ -22,7 +22,7 @@ Friend Class f77InfoSessao
         CR77LibView.CR_s76CenterForm(Me)
         With CR77LibLogin.HSIS
             lblModulo.Caption = "Módulo: " & .NroModulo & " - Gerenciador de Regras"
-            lblVersao.Caption = "Versão: " & .VERSAO
+            lblVersao.Caption = "Versão: " & CR77Lib.gVersaoLicenca.Replace("777", "800")
             lblUsuario.Caption = "Usuário: " & .UsrNome & " (" & .UsrNomeNivel & ")"
             lblEstacao.Caption = "Estação: " & .NroEstacao
             lblEmpresa.Caption = "Empresa: " & .CodEmpresa
