@@ -134,6 +134,32 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub TraduzTodasParaQuandoInterrompida()
+        For i = 100 To 399
+            GravaRegra("R" & i, "Regra " & i, "X = " & i)
+        Next
+        Dim linhas As String() = Nothing
+        Ui.Responde(Sub(f)
+                        linhas = Lista(CType(f, f76Resumo).List1)
+                        f.Close()
+                    End Sub)
+        Ui.Roda(Sub()
+                    Dim relogio As New Timer With {.Interval = 1}
+                    AddHandler relogio.Tick, Sub()
+                                                 Dim progresso = Application.OpenForms("frmProgresso")
+                                                 If progresso Is Nothing Then Return
+                                                 relogio.Stop()
+                                                 CType(Ui.Ctl(progresso, "cmdInterrompe"), Button).PerformClick()
+                                             End Sub
+                    relogio.Start()
+                    Botao0("TRADUZTODAS")
+                    relogio.Dispose()
+                End Sub)
+        Assert.Equal("** Processo cancelado pelo usuário!", linhas.Last())
+        Assert.True(linhas.Length < 302)
+    End Sub
+
+    <Fact>
     Public Sub AlteraOTipoEGuarda()
         AbreRegra("R002")
         Ui.Roda(Sub()
