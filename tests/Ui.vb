@@ -90,10 +90,15 @@ Friend Module Ui
         Return f.Controls.Find(nome, True).First()
     End Function
 
+    ''' <summary>Whether the form's Load has ended (a Load that calls DoEvents lets the ticks in early).</summary>
+    Private Function Carregado(ByVal f As Form) As Boolean
+        Return CBool(GetType(Form).GetField("is_loaded", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+    End Function
+
     Private Sub Verifica(ByVal sender As Object, ByVal e As EventArgs)
         vistos.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.IsDisposed AndAlso f.Modal AndAlso f.Visible AndAlso Not vistos.Contains(f) Then
+            If Not f.IsDisposed AndAlso f.Modal AndAlso f.Visible AndAlso Carregado(f) AndAlso Not vistos.Contains(f) Then
                 vistos.Add(f)
                 Dim texto = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 If texto IsNot Nothing Then Mensagens.Add(CStr(texto.GetValue(f)))
