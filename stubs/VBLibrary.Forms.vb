@@ -44,9 +44,12 @@ Namespace VBLibrary
                 If TypeOf f Is VB6MdiForm Then mdi = f
             Next
             If Modal <> 0 Then
+                Dim others As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Enabled).ToList()
                 ShowDialog(If(TryCast(OwnerForm, IWin32Window), mdi))
                 ' Unloaded (not just hidden): dispose, so My.Forms makes a fresh one next time.
-                If _closed Then Dispose()
+                ' Hidden (VB6's Hide): it stays loaded, but Mono gives back the forms the dialog
+                ' disabled only when it closes, so they are enabled here.
+                If _closed Then Dispose() Else others.ForEach(Sub(f) f.Enabled = True)
             Else
                 If MDIChild AndAlso mdi IsNot Nothing AndAlso MdiParent Is Nothing Then MdiParent = mdi
                 MyBase.Show()

@@ -9,7 +9,8 @@ Friend Module Ui
     Private alvo As Control
     Private relogio As System.Windows.Forms.Timer
     Private ReadOnly respostas As New Queue(Of Action(Of Form))
-    Private ReadOnly vistos As New HashSet(Of Form)
+    ' The windows of the dialogs already seen: a dialog hidden and shown again has a new one.
+    Private ReadOnly vistos As New HashSet(Of IntPtr)
     Private inesperado As String
     ''' <summary>Texts of the message boxes answered during the last step.</summary>
     Public Mensagens As New List(Of String)
@@ -96,10 +97,9 @@ Friend Module Ui
     End Function
 
     Private Sub Verifica(ByVal sender As Object, ByVal e As EventArgs)
-        vistos.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.IsDisposed AndAlso f.Modal AndAlso f.Visible AndAlso Carregado(f) AndAlso Not vistos.Contains(f) Then
-                vistos.Add(f)
+            If Not f.IsDisposed AndAlso f.Modal AndAlso f.Visible AndAlso Carregado(f) AndAlso Not vistos.Contains(f.Handle) Then
+                vistos.Add(f.Handle)
                 Dim texto = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 If texto IsNot Nothing Then Mensagens.Add(CStr(texto.GetValue(f)))
                 If respostas.Count > 0 Then

@@ -22,7 +22,14 @@ Public Class VisualizarTests
                         d.cmdInvoca.PerformClick()
                     End Sub)
         Botao("LOCALIZA")
-        Ui.Roda(Sub() Assert.Equal("VALOR = 2", Editor.txtFonte.Text))
+        Ui.Roda(Sub()
+                    Assert.Equal("VALOR = 2", Editor.txtFonte.Text)
+                    Assert.True(MDI.Enabled AndAlso Editor.Enabled)
+                End Sub)
+        ' Hidden, not unloaded: shown again, and Sai also leaves the module usable.
+        Ui.Responde(Sub(f) CType(f, f76Localizar).cmdOK.PerformClick())
+        Botao("LOCALIZA")
+        Ui.Roda(Sub() Assert.True(MDI.Enabled AndAlso Editor.Enabled))
     End Sub
 
     <Fact>
