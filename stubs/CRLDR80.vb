@@ -152,9 +152,9 @@ Namespace CRLDR80
             Return achados(i - 1)
         End Function
 
-        ''' <summary>Shows, in a modal window, the stored object text of rule codigo.</summary>
+        ''' <summary>Shows, in a modal window, the stored object text of rule codigo (codes are kept in upper case).</summary>
         Public Sub CR_ShowAssembly(codigo As String)
-            Dim rs = cn.Execute("SELECT regObjeto FROM REM_REGRA_FONTE WHERE regCodRegra = @p0", codigo)
+            Dim rs = cn.Execute("SELECT regObjeto FROM REM_REGRA_FONTE WHERE regCodRegra = @p0", UCase(codigo))
             Dim texto = If(rs.EOF, "", "" & rs.Fields("regObjeto").Value)
             If texto = "" Then
                 MsgBox("A regra " & codigo & " ainda não foi traduzida.", MsgBoxStyle.Information, "Código Objeto")

@@ -197,6 +197,7 @@ Public Class CodigoObjetoTests
         AbreRegra("R002")
         Ui.RespondeMsg(DialogResult.OK)
         Botao("TRADUZ")
+        AbreRegra("r002")
         Dim objeto As String = ""
         Ui.Responde(Sub(f)
                         objeto = String.Join(vbLf, Ui.Todos(f).Select(Function(c) c.Text))
