@@ -50,7 +50,7 @@ Partial Friend Class MDIRegras
                             If R_fConverteADO() = False Then
                                 stBarStatus.Text = ""
                                 Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
-                                Exit Sub
+                                GoTo Saida
                             End If
                         End If
                     End With
@@ -75,6 +75,8 @@ TrataErro:
 Saida:
         Me.stBarStatus.Text = ""
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        ' Not shown: the module ends here, without asking.
+        End
         Exit Sub
         Resume
     End Sub

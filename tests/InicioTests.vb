@@ -33,6 +33,14 @@ Public Class InicioTests
         Ui.RespondeMsg(DialogResult.OK)
         Assert.False(Ui.Le(Function() CR77LibLogin.CR_f77Inicializa(False, "ADMIN", 76)))
         Assert.Equal(CR77Lib.oErr.CR_Texto(76), Ui.Mensagens.Single())
+        ' Started by hand, without the session: its message is answered, then it ends, with no main window.
+        Dim modulo = Process.Start(New ProcessStartInfo("mono", """" & GetType(MDIRegras).Assembly.Location & """") With {.UseShellExecute = False})
+        Try
+            Process.Start(New ProcessStartInfo("xdotool", "search --sync --name Inicializa keydown Return") With {.UseShellExecute = False, .RedirectStandardError = True}).WaitForExit(30000)
+            Assert.True(modulo.WaitForExit(20000))
+        Finally
+            If Not modulo.HasExited Then modulo.Kill()
+        End Try
     End Sub
 End Class
 
