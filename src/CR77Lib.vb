@@ -20,7 +20,7 @@ Module CR77Lib
 
     ' Bloqueio do módulo por inatividade ou restrição de horário
     Public I_ModBloqInatRestAcesso As Boolean
-    Public I_TempoAnterior As Short
+    Public I_TempoAnterior As Integer
     Public I_RestricaoHorario As Short
     Public I_TempoMaxInatividade As Short
 

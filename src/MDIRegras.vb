@@ -125,7 +125,7 @@ Saida:
 
         Dim timestruct As LASTINPUTINFO
         Dim kform As VBLibrary.VB6Form
-        Dim lTempo As Short
+        Dim lTempo As Integer
         Dim oPerfil As CRLgnMgr80.CRPerfil
 
         ' GetLastInputInfo requires cbSize to be set before the call.
@@ -135,7 +135,7 @@ Saida:
 
         ' Idle seconds since the last keyboard or mouse input, rounded: tick 125400 and dwTime
         ' 120000 give 5.
-        lTempo = CShort(FormatNumber((GetTickCount() - timestruct.dwTime) / 1000, 0))
+        lTempo = CInt(FormatNumber((GetTickCount() - timestruct.dwTime) / 1000, 0))
 
         If I_ModBloqInatRestAcesso = False Then 'Bloq ja nao esta bloqueado?
             I_TempoAnterior = lTempo
@@ -156,6 +156,8 @@ Saida:
 
                         Call CR77Lib.oAudit.CR_Registra("Módulo bloqueado por limite Do tempo de inatividade")
 
+                    Else
+                        GoTo SAIDA
                     End If
 
                 End If

@@ -26,7 +26,8 @@ Module Pathing
                 Dim [error] As Integer = WNetGetConnection(originalPath.Substring(0, 2), sb, size)
                 If ([error] = 0) Then
                     Dim localpath As DirectoryInfo = New DirectoryInfo(originalPath)
-                    Dim path1 As String = Path.GetFullPath(originalPath).Substring(Path.GetPathRoot(originalPath).Length)
+                    ' Only the drive name is replaced, so the folder keeps its leading backslash.
+                    Dim path1 As String = Path.GetFullPath(originalPath).Substring(2)
                     Return sb.ToString().Trim() & path1
                 End If
             End If

@@ -99,6 +99,7 @@ Module R_LdrLib
         R_fConverteADO = True
 L0:
         RR = Nothing
+        Cmd.Close()
         Exit Function
 L1:
         oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Conversão das Regras(ADO)")
@@ -112,8 +113,8 @@ L1:
         HSIS.BDConexao.Execute(sSQL)
 
         R_fConverteADO = False
-        ' Resume L0 clears the error state, so the function releases RR and returns False without
-        ' raising to the caller.
+        ' Resume L0 clears the error state, so the function releases RR, closes Cmd and returns
+        ' False without raising to the caller.
         Resume L0
 
     End Function

@@ -137,6 +137,9 @@ Private Sub tvLDR_NodeClick(ByVal Node As VBLibrary.VB6Node) Handles tvLDR.NodeC
         Dim lsTemp As String
         txSintaxe.Text = ""
         lblDescricao.Caption = ""
+        lblAjuda.Caption = ""
+        llHelpID = 0
+        cmdAjuda.Enabled = False
 
         If Node.Parent Is Nothing Then
             txSintaxe.Text = ""

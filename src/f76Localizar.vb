@@ -7,9 +7,11 @@ Partial Friend Class f76Localizar
 	Private Sub cmdInvoca_click() Handles cmdInvoca.Click
 
 		On Error Resume Next
-		R_psqRetorno = -1
 		Dim iJ As Short
 		iJ = InStr(List1.Text, "-")
+		' No item chosen (or no "-"): nothing is picked and the dialog stays open.
+		If iJ = 0 Then Exit Sub
+		R_psqRetorno = -1
 		' The rule code is the text before the first "-", trimmed: "R012 - Desconto" gives "R012".
 		R_psqCdRegra = Trim(VB.Left(List1.Text, iJ - 1))
 		Me.Hide()

@@ -59,6 +59,8 @@ Friend Class f76Resumo
 		' TRAD3.RES in the temp folder.
 		Temp = CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CStr(CR77LibLogin.HSIS.NroEstacao) & ".RES"
 		VBLibrary.VB6FileMethods.FileOpen6(fStHdl, Temp, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+		' A file that is missing or cannot be opened leaves the list empty.
+		If Err.Number <> 0 Then Exit Sub
 		
 		i = 1
 		While Not VBLibrary.VB6FileMethods.EOF6(fStHdl)

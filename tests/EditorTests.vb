@@ -131,6 +131,20 @@ Public Class EditorTests
         Assert.Equal("R001 - Desconto: OK", linhas(0))
         Assert.StartsWith("R002 - Salário: Erro na linha 1", linhas(1))
         Assert.Contains("R002 - Salário", IO.File.ReadAllText(VisualBasic6_Support.Printer6.LastDocument))
+        ' A temp folder that cannot be written: the error, then an empty summary.
+        Dim temp = CR77LibLogin.HSIS.DiretorioTemp
+        CR77LibLogin.HSIS.DiretorioTemp = IO.Path.Combine(temp, "inexistente") & IO.Path.DirectorySeparatorChar
+        Ui.RespondeMsg(DialogResult.OK)
+        Ui.Responde(Sub(f)
+                        linhas = Lista(CType(f, f76Resumo).List1)
+                        f.Close()
+                    End Sub)
+        Try
+            Botao("TRADUZTODAS")
+        Finally
+            CR77LibLogin.HSIS.DiretorioTemp = temp
+        End Try
+        Assert.Empty(linhas)
     End Sub
 
     <Fact>

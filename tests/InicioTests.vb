@@ -116,10 +116,12 @@ Public Class BloqueioTests
     <Fact>
     Public Sub InatividadeBloqueiaELoginDesbloqueia()
         CR77Lib.I_TempoMaxInatividade = 1
-        Ui.Responde(Sub(f)
-                        Ui.Ctl(f, "txtSenha").Text = "admin"
-                        Ui.Ctl(f, "cmdOK").PerformClick()
-                    End Sub)
+        For i = 1 To 2
+            Ui.Responde(Sub(f)
+                            Ui.Ctl(f, "txtSenha").Text = "admin"
+                            Ui.Ctl(f, "cmdOK").PerformClick()
+                        End Sub)
+        Next
         Ui.Roda(Sub()
                     Assert.True(Espera(Function() Not Editor.Enabled, 75))
                     Assert.False(MDI.mnuArqOpc(3).Enabled)
@@ -127,7 +129,33 @@ Public Class BloqueioTests
                     Assert.True(Espera(Function() Editor.Enabled, 10))
                     Assert.True(MDI.mnuArqOpc(3).Enabled)
                     Assert.False(CR77Lib.I_ModBloqInatRestAcesso)
+                    ' Ten hours without input (more seconds than a Short holds) also lock.
+                    GetType(WinApi).GetField("ultimaEntrada", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Environment.TickCount - 36000000)
+                    Assert.True(Espera(Function() Not Editor.Enabled, 5))
+                    MoveOMouse()
+                    Assert.True(Espera(Function() Editor.Enabled, 10))
                 End Sub)
         CR77Lib.I_TempoMaxInatividade = 0
+    End Sub
+
+    <Fact>
+    Public Sub RestricaoForaDoHorarioSemLimiteDeInatividadeNaoBloqueia()
+        ' Restricted hours that exclude now (the settings are read-only in memory: opened for the test).
+        Dim ajustes = Configuration.ConfigurationManager.AppSettings
+        Dim horario = ajustes("HorarioRestrito")
+        GetType(Collections.Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ajustes, False)
+        ajustes("HorarioRestrito") = Format(Now.AddHours(1), "HH:mm") & "-" & Format(Now.AddHours(2), "HH:mm")
+        CR77Lib.I_RestricaoHorario = 1
+        CR77Lib.I_TempoMaxInatividade = 0
+        Try
+            Ui.Roda(Sub()
+                        Espera(Function() False, 3)
+                        Assert.True(Editor.Enabled)
+                        Assert.False(CR77Lib.I_ModBloqInatRestAcesso)
+                    End Sub)
+        Finally
+            ajustes("HorarioRestrito") = horario
+            CR77Lib.I_RestricaoHorario = 0
+        End Try
     End Sub
 End Class

@@ -13,6 +13,9 @@ Public Class VisualizarTests
     Public Sub LocalizaPeloTextoEAbreARegra()
         Ui.Responde(Sub(f)
                         Dim d As f76Localizar = f
+                        ' A double-click on the empty list picks nothing: the dialog stays open.
+                        Dispara(d.List1, "OnDoubleClick", EventArgs.Empty)
+                        Assert.True(d.Visible)
                         d.cmdPesquisa.PerformClick()
                         Assert.Equal(0, d.List1.ListCount)
                         d.txPesq.Text = "valor"
