@@ -87,7 +87,7 @@ Partial Class f76LDRInstrucoes
     'Picture1
     '
     Me.Picture1.BackColor = System.Drawing.SystemColors.Window
-    Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.ccFixedSingle
+    Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
     Me.Picture1.Controls.Add(Me.Label6)
     Me.Picture1.Controls.Add(Me.Label5)
     Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
@@ -102,7 +102,7 @@ Partial Class f76LDRInstrucoes
     '
     Me.Label6.AutoSize = True
     Me.Label6.BackColor = System.Drawing.SystemColors.Control
-    Me.Label6.BackStyle = VBLibrary.VB6BackStyleConstants.ccTransparent
+    Me.Label6.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
     Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
     Me.Label6.ForeColor = System.Drawing.SystemColors.ControlText
     Me.Label6.Location = New System.Drawing.Point(8, 4)
@@ -115,7 +115,7 @@ Partial Class f76LDRInstrucoes
     '
     Me.Label5.AutoSize = True
     Me.Label5.BackColor = System.Drawing.SystemColors.Control
-    Me.Label5.BackStyle = VBLibrary.VB6BackStyleConstants.ccTransparent
+    Me.Label5.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
     Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
     Me.Label5.ForeColor = System.Drawing.SystemColors.ControlText
     Me.Label5.Location = New System.Drawing.Point(20, 24)
@@ -161,7 +161,7 @@ Partial Class f76LDRInstrucoes
     'lblAjuda
     '
     Me.lblAjuda.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-    Me.lblAjuda.BorderStyle = VBLibrary.VB6BorderStyleConstants.ccFixedSingle
+    Me.lblAjuda.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
     Me.lblAjuda.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
     Me.lblAjuda.ForeColor = System.Drawing.SystemColors.ControlText
     Me.lblAjuda.Location = New System.Drawing.Point(236, 232)

@@ -47,7 +47,7 @@ Partial Class f76Localizar
         'Picture1
         '
         Me.Picture1.BackColor = System.Drawing.SystemColors.Window
-        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.FixedSingle
+        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
         Me.Picture1.Controls.Add(Me.Label3)
         Me.Picture1.Controls.Add(Me.Label2)
         Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
@@ -62,7 +62,7 @@ Partial Class f76Localizar
         '
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
-        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label3.Location = New System.Drawing.Point(8, 4)
@@ -73,10 +73,10 @@ Partial Class f76Localizar
         '
         'Label2
         '
-        Me.Label2.Appearance = VBLibrary.VB6AppearanceConstants.Flat
+        Me.Label2.Appearance = VBLibrary.VB6AppearanceConstants.vbAppearFlat
         Me.Label2.AutoSize = True
         Me.Label2.BackColor = System.Drawing.SystemColors.Window
-        Me.Label2.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label2.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label2.ForeColor = System.Drawing.Color.Black
         Me.Label2.Location = New System.Drawing.Point(20, 24)
@@ -143,7 +143,7 @@ Partial Class f76Localizar
         '
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.SystemColors.Control
-        Me.Label1.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label1.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label1.Location = New System.Drawing.Point(5, 78)
@@ -157,7 +157,7 @@ Partial Class f76Localizar
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoSize = True
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.FixedSingle
+        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.vbFixedSingle
         Me.ClientSize = New System.Drawing.Size(391, 340)
         Me.Controls.Add(Me.Picture1)
         Me.Controls.Add(Me.cmdOK)

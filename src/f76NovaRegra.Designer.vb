@@ -53,7 +53,7 @@ Partial Class f76NovaRegra
 		'Picture1
 		'
 		Me.Picture1.BackColor = System.Drawing.SystemColors.Window
-		Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbBSSingle
+		Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
 		Me.Picture1.Controls.Add(Me.Label3)
 		Me.Picture1.Controls.Add(Me.Label4)
 		Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top

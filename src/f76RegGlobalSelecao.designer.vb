@@ -51,7 +51,7 @@ Partial Class f76RegGlobalSelecao
         'Picture1
         '
         Me.Picture1.BackColor = System.Drawing.SystemColors.Window
-        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.FixedSingle
+        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
         Me.Picture1.Controls.Add(Me.Label3)
         Me.Picture1.Controls.Add(Me.Label4)
         Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
@@ -66,7 +66,7 @@ Partial Class f76RegGlobalSelecao
         '
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
-        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label3.Location = New System.Drawing.Point(8, 4)
@@ -79,7 +79,7 @@ Partial Class f76RegGlobalSelecao
         '
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.SystemColors.Control
-        Me.Label4.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label4.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label4.Location = New System.Drawing.Point(16, 24)
@@ -119,7 +119,7 @@ Partial Class f76RegGlobalSelecao
         Me.cbRG.Location = New System.Drawing.Point(12, 80)
         Me.cbRG.Name = "cbRG"
         Me.cbRG.Size = New System.Drawing.Size(121, 21)
-        Me.cbRG.Style = VBLibrary.VBRUN.ComboBoxConstants.DropdownList
+        Me.cbRG.Style = VBLibrary.VBRUN.ComboBoxConstants.vbComboDropdownList
         Me.cbRG.TabIndex = 3
         '
         'cbRGTipo
@@ -130,7 +130,7 @@ Partial Class f76RegGlobalSelecao
         Me.cbRGTipo.Location = New System.Drawing.Point(156, 80)
         Me.cbRGTipo.Name = "cbRGTipo"
         Me.cbRGTipo.Size = New System.Drawing.Size(113, 21)
-        Me.cbRGTipo.Style = VBLibrary.VBRUN.ComboBoxConstants.DropdownList
+        Me.cbRGTipo.Style = VBLibrary.VBRUN.ComboBoxConstants.vbComboDropdownList
         Me.cbRGTipo.TabIndex = 0
         '
         'Label1
@@ -163,7 +163,7 @@ Partial Class f76RegGlobalSelecao
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoSize = True
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.FixedSingle
+        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.vbFixedSingle
         Me.ClientSize = New System.Drawing.Size(291, 162)
         Me.ControlBox = False
         Me.Controls.Add(Me.Picture1)

@@ -102,7 +102,7 @@ Partial Class f76RegraImportacao
         'Picture1
         '
         Me.Picture1.BackColor = System.Drawing.SystemColors.Window
-        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vb6FixedSingle
+        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
         Me.Picture1.Controls.Add(Me.Label3)
         Me.Picture1.Controls.Add(Me.Label4)
         Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
@@ -117,7 +117,7 @@ Partial Class f76RegraImportacao
         '
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
-        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.vb6Transparent
+        Me.Label3.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label3.Location = New System.Drawing.Point(8, 4)
@@ -130,7 +130,7 @@ Partial Class f76RegraImportacao
         '
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.SystemColors.Control
-        Me.Label4.BackStyle = VBLibrary.VB6BackStyleConstants.vb6Transparent
+        Me.Label4.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label4.Location = New System.Drawing.Point(16, 24)
@@ -215,7 +215,7 @@ Partial Class f76RegraImportacao
         'lblMensagem
         '
         Me.lblMensagem.BackColor = System.Drawing.SystemColors.Control
-        Me.lblMensagem.BorderStyle = VBLibrary.VB6BorderStyleConstants.vb6FixedSingle
+        Me.lblMensagem.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
         Me.lblMensagem.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblMensagem.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblMensagem.Location = New System.Drawing.Point(0, 212)
@@ -227,7 +227,7 @@ Partial Class f76RegraImportacao
         '
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.SystemColors.Control
-        Me.Label1.BackStyle = VBLibrary.VB6BackStyleConstants.vb6Transparent
+        Me.Label1.BackStyle = VBLibrary.VB6BackStyleConstants.vbTransparent
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label1.Location = New System.Drawing.Point(5, 128)
@@ -241,7 +241,7 @@ Partial Class f76RegraImportacao
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoSize = True
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.Fixed_Single
+        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.vbFixedSingle
         Me.ClientSize = New System.Drawing.Size(338, 235)
         Me.Controls.Add(Me.Picture1)
         Me.Controls.Add(Me.Frame1)

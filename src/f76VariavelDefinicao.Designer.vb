@@ -60,7 +60,7 @@ Partial Class f76VariavelDefinicao
         'Picture1
         '
         Me.Picture1.BackColor = System.Drawing.SystemColors.Window
-        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbBSFixedSingle
+        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.vbFixedSingle
         Me.Picture1.Controls.Add(Me.Label3)
         Me.Picture1.Controls.Add(Me.Label4)
         Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
@@ -128,7 +128,7 @@ Partial Class f76VariavelDefinicao
         Me.cbVar.Location = New System.Drawing.Point(136, 84)
         Me.cbVar.Name = "cbVar"
         Me.cbVar.Size = New System.Drawing.Size(113, 21)
-        Me.cbVar.Style = VBLibrary.VBRUN.ComboBoxConstants.vbComboDropDownList
+        Me.cbVar.Style = VBLibrary.VBRUN.ComboBoxConstants.vbComboDropdownList
         Me.cbVar.TabIndex = 1
         '
         'txNomeVar

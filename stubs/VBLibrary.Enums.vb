@@ -1,32 +1,22 @@
 ' Stand-in for the VB6 migration runtime (VBLibrary) that LDRMgr's forms are built on:
-' the VB6 constants, with every alias spelling that the designers use (VB is case-insensitive,
-' so spellings that differ only by case are one member), and the twips conversion.
+' the VB6 constants that the designers use, and the twips conversion.
 
 Namespace VBLibrary
 
     ''' <summary>BorderStyle of a Label or PictureBox: 1 = fixed single (0, the default, none).</summary>
     Public Enum VB6BorderStyleConstants
         vbFixedSingle = 1
-        FixedSingle = 1
-        vb6FixedSingle = 1
-        ccFixedSingle = 1
-        vbBSSingle = 1
-        vbBSFixedSingle = 1
     End Enum
 
     ''' <summary>BackStyle of a Label: 0 = transparent, 1 = opaque (the default).</summary>
     Public Enum VB6BackStyleConstants
         vbTransparent = 0
-        Transparent = 0
-        vb6Transparent = 0
-        ccTransparent = 0
         vbOpaque = 1
     End Enum
 
     ''' <summary>Appearance: 0 = flat.</summary>
     Public Enum VB6AppearanceConstants
         vbAppearFlat = 0
-        Flat = 0
     End Enum
 
 End Namespace
@@ -36,13 +26,10 @@ Namespace VBLibrary.VBRUN
     ''' <summary>Form BorderStyle, VB6 numbering (0 none, 1 fixed single, 2 sizable, ...).</summary>
     Public Enum FormBorderStyleConstants
         vbFixedSingle = 1
-        FixedSingle = 1
-        Fixed_Single = 1
     End Enum
 
     ''' <summary>ComboBox Style, VB6 numbering (0 dropdown combo, 1 simple, 2 dropdown list).</summary>
     Public Enum ComboBoxConstants
-        DropdownList = 2
         vbComboDropdownList = 2
     End Enum
 
