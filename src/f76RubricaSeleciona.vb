@@ -60,7 +60,7 @@ Friend Class f76RubricaSeleciona
 
         With PL1
             ' Atribui o tipo da Picklist
-            .Tipo = CRPLst80.crEnumTipoPickList.crTipoPickList000
+            .Tipo = CRPLst80.crEnumTipoPickList.CR_TP_TABLE
             ' Atribui o Titulo da Picklist
             .Titulo = "Rubricas"
             ' Atribui os Campos a serem pesquisados

@@ -5,7 +5,6 @@ Imports System.Linq
 Namespace CRPLst80
 
     Public Enum crEnumTipoPickList
-        crTipoPickList000 = 0
         CR_TP_TABLE = 1
     End Enum
 
