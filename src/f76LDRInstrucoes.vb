@@ -90,7 +90,7 @@ ProcExit:
         Exit Sub
 
 ErrorHandler:
-        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carga das Instruções", 0)
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Carga das Instruções", 0)
         Resume ProcExit
         Resume
     End Sub
@@ -198,7 +198,7 @@ ProcExit:
         Exit Sub
 
 ErrorHandler:
-        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
         Resume ProcExit
     End Sub
 End Class

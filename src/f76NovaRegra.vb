@@ -26,12 +26,12 @@ Friend Class f76NovaRegra
 
 	Private Sub cmdOK_Click()
 		If Trim(txCodRegra.Text) = "" Then
-			CR77Lib.oErr.CR_Msg(83, 16, "Crítica")
+			CR77Lib.oErr.CR_Msg(83, vbCritical, "Crítica")
 			txCodRegra.SetFocus()
 			Exit Sub
 		End If
 		If Trim(txDenom.Text) = "" Then
-			CR77Lib.oErr.CR_Msg(84, 16, "Crítica")
+			CR77Lib.oErr.CR_Msg(84, vbCritical, "Crítica")
 			txDenom.SetFocus()
 			Exit Sub
 		End If
@@ -40,7 +40,7 @@ Friend Class f76NovaRegra
 			.CR_aCodRegra = UCase(Trim(txCodRegra.Text))
 			.CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_EDIT)
 			If .CR_oRetorno = 0 Then
-				CR77Lib.oErr.CR_Msg(85, 16, "Crítica")
+				CR77Lib.oErr.CR_Msg(85, vbCritical, "Crítica")
 				txCodRegra.SetFocus()
 				Exit Sub
 			End If

@@ -25,16 +25,16 @@ Friend Class f76RegGlobalSelecao
     On Error Resume Next
     vNomeRG = ""
     If cbRG.ListIndex = 0 Then
-        vRet = CR77Lib.oErr.CR_ExibeErros(709, "", 16, "Crítica", 1)
+        vRet = CR77Lib.oErr.CR_ExibeErros(709, "", vbCritical, "Crítica", 1)
     Else
         vNomeRG = cbRG.Text
         If cbRGTipo.ListIndex = -1 Then
-            CR77Lib.oErr.CR_Msg(710, 16, "Registrador: " & (vNomeRG))
+            CR77Lib.oErr.CR_Msg(710, vbCritical, "Registrador: " & (vNomeRG))
         Else
             ' Only a result of -1 lets the register be added; any other value reports it as
             ' already existing.
             If LDRMgr.R_LdrLib.R_fExisteRG(vNomeRG, vTipo(cbRGTipo.ListIndex)) <> -1 Then ' Verifica a existencia do registrador.
-                CR77Lib.oErr.CR_Msg(708, 16, "Registrador: " & (vNomeRG))
+                CR77Lib.oErr.CR_Msg(708, vbCritical, "Registrador: " & (vNomeRG))
             Else
                 ' The list entry is the name plus the type suffix, so numeric RG05 becomes
                 ' "RG05%".

@@ -107,18 +107,18 @@ Partial Class f76RegraEditor
         On Error GoTo TrataErro
 
         If txtCodRegra.Text = "" Then
-            CR77Lib.oErr.CR_Msg("83", "16", "Crítica")
+            CR77Lib.oErr.CR_Msg(83, vbCritical, "Crítica")
             Exit Sub
         End If
         lfLoading = True
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With oLDR
             .CR_aCodRegra = UCase(txtCodRegra.Text)
             .CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_EDIT)
             liRetorno = .CR_oRetorno
             Select Case liRetorno
                 Case 1
-                    CR77Lib.oErr.CR_Msg(67, 16, "Abertura")
+                    CR77Lib.oErr.CR_Msg(67, vbCritical, "Abertura")
                 Case 0
                     R_sCodRegra = txtCodRegra.Text
                     txtNomeRegra.Text = .CR_aDescricao
@@ -137,11 +137,11 @@ Partial Class f76RegraEditor
         End With
 Fim:
         lfLoading = False
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
 TrataErro:
-        liRetorno = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, "16", "Busca Regra", "0")
+        liRetorno = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Busca Regra", 0)
         Resume Fim
 
     End Sub
@@ -257,7 +257,7 @@ TrataErro:
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
         On Error Resume Next
 
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With CR77Lib.oRegistry
             .CR_HKEY = CRRegMgr80.crEnumTipoHKEY.CR_HKCU
             .CR_PermanentKey = "SOFTWARE"
@@ -267,7 +267,7 @@ TrataErro:
             lfOperOk = -.CR_GravaValor("Editor", "TamFonte", Me.txtFonte.FontSize)
             lfOperOk = -.CR_GravaValor("Editor", "Video", IIf(mnuOpcVideoN.Checked, "Normal", "Reverso"))
         End With
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         CR77Lib.I_ProcGeracaoAtivo = CR77Lib.I_ProcGeracaoAtivo - 1
         'habilita menu do MDI
         MDIRegras.mnuArquivo.Visible = True
@@ -287,8 +287,8 @@ TrataErro:
         On Error Resume Next
 
         lwAux = 0
-        If KeyCode = 46 Then
-            lwItem = CR77Lib.oErr.CR_Msg("711", "292", "Exclusão")
+        If KeyCode = Keys.Delete Then
+            lwItem = CR77Lib.oErr.CR_Msg(711, 292, "Exclusão")
             If lwItem = vbYes Then
                 lwAux = lstGbl.ListIndex
                 Call lstGbl.RemoveItem(lstGbl.ListIndex)
@@ -315,8 +315,8 @@ TrataErro:
 
         On Error Resume Next
 
-        If KeyCode = 46 Then
-            lwItem = CR77Lib.oErr.CR_Msg("91", "292", "Exclusão")
+        If KeyCode = Keys.Delete Then
+            lwItem = CR77Lib.oErr.CR_Msg(91, 292, "Exclusão")
             If lwItem = vbYes Then
                 lwAux = lstRub.ListIndex
                 Call lstRub.RemoveItem(lstRub.ListIndex)
@@ -344,8 +344,8 @@ TrataErro:
         On Error Resume Next
 
         lwAux = 0
-        If KeyCode = 46 Then
-            lwItem = CR77Lib.oErr.CR_Msg("92", "292", "Exclusão")
+        If KeyCode = Keys.Delete Then
+            lwItem = CR77Lib.oErr.CR_Msg(92, 292, "Exclusão")
             If lwItem = vbYes Then
                 lwAux = lstVar.ListIndex
                 Call lstVar.RemoveItem(lstVar.ListIndex)
@@ -372,7 +372,7 @@ TrataErro:
     End Sub
 
     Private Sub mnuArqAbrir_Click() Handles mnuArqAbrir.Click
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         If Not fChkStatus() Then Exit Sub
 
         'limpa a tela de edição
@@ -448,7 +448,7 @@ TrataErro:
 
         lwProxima = VBLibrary.VB6FileMethods.FreeFile6(0)
         VBLibrary.VB6FileMethods.FileOpen6(lwProxima, R_sArqExpImp, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         'se o export eh so da R_sCodRegra:
         If R_fExpImpRegra = 1 Then
             R_sHeader = R_fMontaHeader()
@@ -462,7 +462,7 @@ TrataErro:
         If lwContaReg = 0 Then
             'Deu erro: teve erro na montagem do SET
             Call oResumo.CR_GravaTexto("** Encerrado por erro!")
-            CR77Lib.oErr.CR_Msg("94", "64", "Exportação Total")
+            CR77Lib.oErr.CR_Msg(94, vbInformation, "Exportação Total")
             GoTo lb_Fim
         End If
 
@@ -470,14 +470,14 @@ TrataErro:
         oLDR.CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_INI_SEQ)
         If oLDR.CR_oRetorno Then
             Call oResumo.CR_GravaTexto("** Encerrado por erro!")
-            CR77Lib.oErr.CR_Msg("94", "64", "Exportação Total")
+            CR77Lib.oErr.CR_Msg(94, vbInformation, "Exportação Total")
             GoTo lb_Fim
         End If
 
         lwValor = 100 / lwContaReg
 
         'dispara barra de progresso
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         With CR77Lib.oProgresso
             .CR_iPermiteInterromper = True
             .CR_iTituloJanela = "Exportação Total"
@@ -521,7 +521,7 @@ lb_Fim:
         Call CR77Lib.oProgresso.CR_Termina()
         VBLibrary.VB6FileMethods.FileClose6(lwProxima)
         Call oResumo.CR_ExibeResumo(True)
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
 TrataErro:
@@ -562,10 +562,10 @@ ExportaRegra:
             End If
 
         If fChkStatus() Then
-            Me.MousePointer = 11
+            Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
             f76RegraImportacao.Show(1, Nothing)
             lfLoading = False
-            Me.MousePointer = 0
+            Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         End If
     End Sub
 
@@ -583,7 +583,7 @@ ExportaRegra:
     End Sub
 
     Private Sub mnuArqNova_Click() Handles mnuArqNova.Click
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
             'Check Privilege
             If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_INCLUIR, 0) Then
                 If Not fChkStatus() Then Exit Sub
@@ -610,7 +610,7 @@ ExportaRegra:
                 End If
 
             End If
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub mnuArqSair_Click() Handles mnuArqSair.Click
@@ -628,7 +628,7 @@ ExportaRegra:
             Exit Sub
         End If
 
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With oLDR
             .CR_aCodRegra = UCase(txtCodRegra.Text)
             .CR_aDescricao = txtNomeRegra.Text
@@ -645,7 +645,7 @@ ExportaRegra:
             End If
         End With
 Fim:
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
 TrataErro:
@@ -666,7 +666,7 @@ TrataErro:
 
         If CR77Lib.oErr.CR_Msg(86, 292, "Exclusão") <> vbYes Then Exit Sub
 
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With oLDR
             .CR_aCodRegra = UCase(txtCodRegra.Text)
             .CR_Exclui()
@@ -683,7 +683,7 @@ TrataErro:
         lfTraduzido = True
         Call pTBSetSalva(False)
 Fim:
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
 TrataErro:
@@ -709,21 +709,21 @@ TrataErro:
         'arquivo de resultado lido por f76Resumo
         lwArq = VBLibrary.VB6FileMethods.FreeFile6(0)
         VBLibrary.VB6FileMethods.FileOpen6(lwArq, CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CStr(CR77LibLogin.HSIS.NroEstacao) & ".RES", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
         'calcula o numero de registros e monta SET das Regras
         lwContaReg = oLDR.CR_CalcNroRegs()
         If lwContaReg > 0 Then oLDR.CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_INI_SEQ)
         If lwContaReg = 0 Or oLDR.CR_oRetorno <> 0 Then
             Call R_sWriteStatus("** Encerrado por erro!", lwArq)
-            CR77Lib.oErr.CR_Msg("94", "64", "Tradução Total")
+            CR77Lib.oErr.CR_Msg(94, vbInformation, "Tradução Total")
             GoTo lb_Fim
         End If
 
         lwValor = 100 / lwContaReg
 
         'dispara barra de progresso
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         With CR77Lib.oProgresso
             .CR_iPermiteInterromper = True
             .CR_iTituloJanela = "Tradução Total"
@@ -766,7 +766,7 @@ lb_Fim:
         'termina progresso e exibe o resumo
         Call CR77Lib.oProgresso.CR_Termina()
         VBLibrary.VB6FileMethods.FileClose6(lwArq)
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         f76Resumo.Show(1, Nothing)
         Exit Sub
 
@@ -817,7 +817,7 @@ TrataErro:
     End Sub
 
     Private Sub mnuEDLocaliz_Click() Handles mnuEDLocaliz.Click
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         f76Localizar.Show(1, Nothing)
         If R_psqRetorno Then
             Call pTBSetArq(False)
@@ -843,7 +843,7 @@ TrataErro:
             Call cmdBusca_click()
             lfLoading = False
         End If
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub mnuOpcFontes_Click() Handles mnuOpcFontes.Click
@@ -943,7 +943,7 @@ TrataErro:
     Private Sub mnuVisRegInt_Click() Handles mnuVisRegInt.Click
         On Error Resume Next
         'abre pl com os registradores internos
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With PL1
             .Tipo = CRPLst80.crEnumTipoPickList.CR_TP_TABLE
             .Titulo = "Registradores Internos"
@@ -986,7 +986,7 @@ TrataErro:
     End Sub
 
     Private Sub mnuVisTabelas_click() Handles mnuVisTabelas.Click
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With PL1
             .Tipo = CRPLst80.crEnumTipoPickList.CR_TP_TABLE
             .Indice = 1
@@ -1004,7 +1004,7 @@ TrataErro:
         lwAux = ""
 
         If lstVar.ListCount > 31 Then
-            CR77Lib.oErr.CR_Msg("74", "16", "Variáveis")
+            CR77Lib.oErr.CR_Msg(74, vbCritical, "Variáveis")
             Exit Sub
         End If
 
@@ -1074,12 +1074,12 @@ TrataErro:
             End Select
         End If
 
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
         Call CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub txtCodRegra_Change() Handles txtCodRegra.Change
@@ -1184,7 +1184,7 @@ TrataErro:
                 Call mnuVisTabelas_click()
             Case "TRADUZ"
                 'traduz a regra da tela
-                Me.MousePointer = 11
+                Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
                 lfTraduzido = False
                 With oLDR
                     .CR_aCodRegra = UCase(txtCodRegra.Text)
@@ -1193,13 +1193,13 @@ TrataErro:
                     .CR_aHeader = R_fMontaHeader()
                     .CR_aFonte = txtFonte.Text
                     .CR_Traduz()
-                    Me.MousePointer = 0
+                    Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
                     If .CR_oRetorno Then
                         R_iNroLin = .CR_iNroLinErro
-                        Call CR77Lib.oErr.CR_ExibeErros(0, "Erro na linha " & R_iNroLin & ": " & .CR_aMsgErro, 16, "Tradução", 0)
+                        Call CR77Lib.oErr.CR_ExibeErros(0, "Erro na linha " & R_iNroLin & ": " & .CR_aMsgErro, vbCritical, "Tradução", 0)
                     Else
                         lfTraduzido = True
-                        Call CR77Lib.oErr.CR_Msg(88, 64, "Tradução")
+                        Call CR77Lib.oErr.CR_Msg(88, vbInformation, "Tradução")
                     End If
                 End With
             Case "CALC"
@@ -1214,7 +1214,7 @@ Fim:
         Exit Sub
 
 TrataErro:
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Editor de Regras")
         'fChkStatus e QueryUnload leem CR_oRetorno depois do TRADUZ
         oLDR.CR_oRetorno = 1

@@ -23,7 +23,7 @@ Friend Class f76RegraImpressao
 
         Dim lwAudit As String = ""
 
-        Me.MousePointer = 11
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         If optAtual.Checked Then
             'regra da tela do editor
             With f76RegraEditor
@@ -35,8 +35,8 @@ Friend Class f76RegraImpressao
             With oLDR
                 .CR_MontaSet(CRLDR80.crEnumModoMontaSet.CR_PESQ_INI_SEQ)
                 If .CR_oRetorno Then
-                    Me.MousePointer = 0
-                    CR77Lib.oErr.CR_Msg("94", "64", "Impressão")
+                    Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+                    CR77Lib.oErr.CR_Msg(94, vbInformation, "Impressão")
                     GoTo Fim
                 End If
                 Do While .CR_oRetorno = 0
@@ -50,7 +50,7 @@ Friend Class f76RegraImpressao
         Call CR77Lib.oAudit.CR_Registra("Impressão de Regras" & "/" & lwAudit)
 
 Fim:
-        Me.MousePointer = 0
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         VBLibrary.VB6Methods.Unload6(Me)
         Exit Sub
 

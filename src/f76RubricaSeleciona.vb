@@ -40,12 +40,12 @@ Friend Class f76RubricaSeleciona
             If CR77Lib.oModObj.CR_fExisteRubrica("000", txRubrica.Text) Then
                 R_LdrLib.R_NomeRub = txRubrica.Text
             Else
-                oErr.CR_Msg(93, MsgBoxStyle.Critical, "Crítica")
+                oErr.CR_Msg(93, vbCritical, "Crítica")
                 txRubrica.SetFocus()
                 Exit Sub
             End If
         Else
-            oErr.CR_Msg(72, MsgBoxStyle.Critical, "Crítica")
+            oErr.CR_Msg(72, vbCritical, "Crítica")
             txRubrica.SetFocus()
             Exit Sub
         End If
@@ -56,7 +56,7 @@ Friend Class f76RubricaSeleciona
     End Sub
     Private Sub cmdPlist_Click() Handles cmdPlist.Click
         ' The wait cursor is reset only in PL1_Change or PL1_TrapError.
-        MousePointer = 11
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
         With PL1
             ' Atribui o tipo da Picklist
@@ -105,7 +105,7 @@ Friend Class f76RubricaSeleciona
             txRubrica.Text = PL1.Retorno1
         End If
         ' Atribui Ponteiro "Default" para a aplicação para indicar que o sistema está pronto                  
-        MousePointer = 0
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
     '
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
@@ -113,8 +113,8 @@ Friend Class f76RubricaSeleciona
         '  "Descricao" é o campo que tem o erro descrito da picklist                 
         '  "CodErro"   é o campo que tem o numero do erro a ser tratado
         '  "OndeOcorreu" é o campo que indica onde ocorreu o erro                    
-        Call oErr.CR_ExibeErros(CodErro, Descricao, 16, "Picklist", Tipo)
+        Call oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, "Picklist", Tipo)
         ' Atribui Ponteiro "Default" para a aplicação para indicar que o sistema está pronto                  
-        MousePointer = 0
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 End Class
