@@ -28,8 +28,8 @@ Module CR77Lib
     ''' F1 em qualquer ponto do formulário abre o tópico de ajuda do formulário.
     ''' </summary>
     Public Sub setaHelpContextID(ByVal pForm As VBLibrary.VB6Form)
-        CType(pForm, Form).KeyPreview = True
-        AddHandler CType(pForm, Form).KeyDown, AddressOf sTeclaAjuda
+        pForm.KeyPreview = True
+        AddHandler pForm.KeyDown, AddressOf sTeclaAjuda
     End Sub
 
     Private Sub sTeclaAjuda(ByVal sender As Object, ByVal e As KeyEventArgs)

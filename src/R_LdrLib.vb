@@ -89,7 +89,7 @@ Module R_LdrLib
                 .CR_aFonte = RText
                 ' Each row is saved as soon as it is read. Rows written before a failure are
                 ' removed again by the handler's deletes.
-                .CR_Salva(CShort(1))
+                .CR_Salva(1)
             End With
             RR.MoveNext()
             ' DoEvents keeps the form responsive during a long conversion. It also lets other UI
@@ -275,7 +275,7 @@ L1:
             ' -1 is set first, so an empty list or no match returns -1 without a separate check.
             R_fExisteVar = -1
             If .lstVar.ListCount <> 0 Then
-                For iCont = 0 To CType(.lstVar.ListCount - 1, Short)
+                For iCont = 0 To .lstVar.ListCount - 1
                     If pNomeVar = Mid(.lstVar.List(iCont), 2) Then
                         R_fExisteVar = iCont
                         Exit For

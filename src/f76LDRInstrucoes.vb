@@ -95,7 +95,7 @@ ErrorHandler:
         Resume
     End Sub
     Private Sub cmdAjuda_Click() Handles cmdAjuda.Click
-        HtmlHelp(CType(FMDI, VBLibrary.VB6Form).hWnd, HSIS.HelpFile, 15, llHelpID)
+        HtmlHelp(FMDI.hWnd, HSIS.HelpFile, 15, llHelpID)
     End Sub
     ' ========================================================================
     '  Final das Habilitações

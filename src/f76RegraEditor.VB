@@ -708,7 +708,7 @@ TrataErro:
 
         'arquivo de resultado lido por f76Resumo
         lwArq = VBLibrary.VB6FileMethods.FreeFile6(0)
-        VBLibrary.VB6FileMethods.FileOpen6(lwArq, CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CStr(CR77LibLogin.HSIS.NroEstacao) & ".RES", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        VBLibrary.VB6FileMethods.FileOpen6(lwArq, CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CR77LibLogin.HSIS.NroEstacao & ".RES", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
         'calcula o numero de registros e monta SET das Regras

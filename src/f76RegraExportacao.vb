@@ -17,7 +17,7 @@ Partial Friend Class f76RegraExportacao
 			.CancelError = True
 			.DialogTitle = "Exporta Regras para"
 			.Filter = "Texto (*.txt)|*.txt"
-			.FilterIndex = CShort(0)
+			.FilterIndex = 0
 			.Action = 2
 			' With CancelError set, pressing Cancel raises error 32755. Leaving here keeps the
 			' form open and the previous file name.

@@ -32,7 +32,7 @@ Partial Friend Class f76RegraImportacao
             .CancelError = True
             .DialogTitle = "Importa Regras de"
             .Filter = "Texto (*.txt)|*.txt"
-            .FilterIndex = CShort(1)
+            .FilterIndex = 1
             .FileName = ""
             .Action = 1
             ' With CancelError set, pressing Cancel raises error 32755.

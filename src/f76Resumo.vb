@@ -57,7 +57,7 @@ Friend Class f76Resumo
 		
 		' The name must match the one deleted in Form_Unload. For example, station 3 reads
 		' TRAD3.RES in the temp folder.
-		Temp = CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CStr(CR77LibLogin.HSIS.NroEstacao) & ".RES"
+		Temp = CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CR77LibLogin.HSIS.NroEstacao & ".RES"
 		VBLibrary.VB6FileMethods.FileOpen6(fStHdl, Temp, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
 		' A file that is missing or cannot be opened leaves the list empty.
 		If Err.Number <> 0 Then Exit Sub
@@ -78,7 +78,7 @@ Friend Class f76Resumo
 		
 		On Error Resume Next
 		' Errors are ignored, so the window still closes if the file is already gone.
-		Kill(CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CStr(CR77LibLogin.HSIS.NroEstacao) & ".RES")
+		Kill(CR77LibLogin.HSIS.DiretorioTemp & "TRAD" & CR77LibLogin.HSIS.NroEstacao & ".RES")
 		
 	End Sub
 End Class
