@@ -24,7 +24,6 @@ Partial Friend Class MDIRegras
     End Sub
 
     Private Sub MDIForm_Load() Handles MyBase.Load
-        Dim iResp As Short
         On Error GoTo TrataErro
         Call CR_s76SetMDI(Me)
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
@@ -71,7 +70,7 @@ Partial Friend Class MDIRegras
         End If
         GoTo Saida
 TrataErro:
-        iResp = oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Inicialização", 0)
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Inicialização", 0)
 Saida:
         Me.stBarStatus.Text = ""
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault

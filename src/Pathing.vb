@@ -25,10 +25,8 @@ Module Pathing
                 ' the drive is mapped and sb holds its remote name.
                 Dim [error] As Integer = WNetGetConnection(originalPath.Substring(0, 2), sb, size)
                 If ([error] = 0) Then
-                    Dim localpath As DirectoryInfo = New DirectoryInfo(originalPath)
                     ' Only the drive name is replaced, so the folder keeps its leading backslash.
-                    Dim path1 As String = Path.GetFullPath(originalPath).Substring(2)
-                    Return sb.ToString().Trim() & path1
+                    Return sb.ToString().Trim() & Path.GetFullPath(originalPath).Substring(2)
                 End If
             End If
         End If

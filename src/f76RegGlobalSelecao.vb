@@ -21,11 +21,10 @@ Friend Class f76RegGlobalSelecao
     Private Sub cmdOK_Click() Handles cmdOk.Click
 
     Dim vNomeRG As String
-    Dim vRet As Short
     On Error Resume Next
     vNomeRG = ""
     If cbRG.ListIndex = 0 Then
-        vRet = CR77Lib.oErr.CR_ExibeErros(709, "", vbCritical, "Crítica", 1)
+        CR77Lib.oErr.CR_ExibeErros(709, "", vbCritical, "Crítica", 1)
     Else
         vNomeRG = cbRG.Text
         If cbRGTipo.ListIndex = -1 Then

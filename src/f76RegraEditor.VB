@@ -787,11 +787,8 @@ TrataErro:
     End Sub
 
     Private Sub mnuEdColar_Click() Handles mnuEdColar.Click
-        Dim lwAux As String
-        lwAux = ""
         lwtextPos = Me.txtFonte.SelStart
-        lwAux = VBLibrary.VB6Methods.Clipboard6.GetText(1)
-        Me.txtFonte.SelText = lwAux
+        Me.txtFonte.SelText = VBLibrary.VB6Methods.Clipboard6.GetText(1)
         If Me.txtFonte.Enabled = True Then
             Me.txtFonte.SetFocus()
         End If
@@ -806,11 +803,8 @@ TrataErro:
     End Sub
 
     Private Sub mnuEdCortar_Click() Handles mnuEdCortar.Click
-        Dim lwAux As String
-        lwAux = ""
         If Me.txtFonte.SelText <> "" Then
-            lwAux = Me.txtFonte.SelText
-            VBLibrary.VB6Methods.Clipboard6.SetText(lwAux, -1)
+            VBLibrary.VB6Methods.Clipboard6.SetText(Me.txtFonte.SelText, -1)
             Me.txtFonte.SelText = ""
         End If
         Me.txtFonte.SetFocus()

@@ -40,7 +40,6 @@ Friend Class f76Resumo
 
 	Private Sub Form_Load() Handles MyBase.Load
 		
-		Dim i As Short
 		Dim Buf As String
 		Dim Temp As String
 		
@@ -62,11 +61,9 @@ Friend Class f76Resumo
 		' A file that is missing or cannot be opened leaves the list empty.
 		If Err.Number <> 0 Then Exit Sub
 		
-		i = 1
 		While Not VBLibrary.VB6FileMethods.EOF6(fStHdl)
 			Buf = VBLibrary.VB6FileMethods.FileLineInput6(fStHdl)
 			List1.AddItem(Buf, -1)
-			i = i + 1
 			' Keeps the window responsive while a long summary loads.
 			VBLibrary.VB6Methods.DoEvents6()
 		End While 
