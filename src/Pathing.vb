@@ -10,7 +10,7 @@ Module Pathing
         ByRef length As Integer) As Integer
     End Function
 
-    Public Function GetUNCPath2(ByVal originalPath As String) As String
+    Public Function GetUNCPath(ByVal originalPath As String) As String
         Dim sb As StringBuilder = New StringBuilder(512)
         ' size starts as the buffer capacity and is passed by reference to the API call.
         Dim size As Integer = sb.Capacity

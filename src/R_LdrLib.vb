@@ -61,22 +61,22 @@ Module R_LdrLib
         Dim sSQL As String = ""
         Dim RText As String = ""
 
-        Dim Cmd As New ADODB.Connection
+        Dim Conexao As New ADODB.Connection
         Dim RR As ADODB.Recordset
 
         ' With a client-side cursor the whole result set is fetched before the loop starts, so the
         ' loop does not depend on a server cursor staying open.
-        Cmd.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        Conexao.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' ConnectionTimeout (300 seconds) limits only the opening of the connection; the query
         ' runs under the command timeout instead.
-        Cmd.ConnectionTimeout = 300
-        Cmd.Open(HSIS.BDCnxString)
+        Conexao.ConnectionTimeout = 300
+        Conexao.Open(HSIS.BDCnxString)
 
         ' Cria o objeto e instancia
 
         sSQL = "SELECT * FROM REGRAS ORDER BY regCodRegra"
         ' Rows are processed in rule-code order, so rules are saved in that order.
-        RR = Cmd.Execute(sSQL)
+        RR = Conexao.Execute(sSQL)
         ' With an empty REGRAS table nothing is saved and the function still returns True.
         Do While RR.EOF = False
             ' Concatenating with "" turns a Null source text into an empty string.
@@ -99,7 +99,7 @@ Module R_LdrLib
         R_fConverteADO = True
 L0:
         RR = Nothing
-        Cmd.Close()
+        Conexao.Close()
         Exit Function
 L1:
         oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Conversão das Regras(ADO)")
@@ -113,7 +113,7 @@ L1:
         HSIS.BDConexao.Execute(sSQL)
 
         R_fConverteADO = False
-        ' Resume L0 clears the error state, so the function releases RR, closes Cmd and returns
+        ' Resume L0 clears the error state, so the function releases RR, closes Conexao and returns
         ' False without raising to the caller.
         Resume L0
 

@@ -405,7 +405,7 @@ TrataErro:
 
     Private Sub mnuArqExport_Click() Handles mnuArqExport.Click
 
-        Dim fempty As New Stack(Of Integer)()
+        Dim lwPilhaRetorno As New Stack(Of Integer)()
 
         On Error GoTo TrataErro
 
@@ -453,7 +453,7 @@ TrataErro:
         If R_fExpImpRegra = 1 Then
             R_sHeader = R_fMontaHeader()
             R_sFonte = R_sHeader + txtFonte.Text
-            fempty.Push(1)
+            lwPilhaRetorno.Push(1)
             GoTo ExportaUma
         End If
 
@@ -492,7 +492,7 @@ LeRegra:
         R_sCodRegra = oLDR.CR_aCodRegra
         R_sNomeRegra = oLDR.CR_aDescricao
         R_sFonte = oLDR.CR_aHeader + vbCrLf + oLDR.CR_aFonte
-        fempty.Push(2)
+        lwPilhaRetorno.Push(2)
 ExportaUma:
         GoTo ExportaRegra
 RetornoExporta:
@@ -541,11 +541,11 @@ ExportaRegra:
                         "Regra: " & R_sCodRegra)
 
 
-        If fempty.Count = 0 Then
+        If lwPilhaRetorno.Count = 0 Then
             Err.Raise(3)
         End If
 
-        Select Case fempty.Pop()
+        Select Case lwPilhaRetorno.Pop()
             Case 1
                 GoTo GravaTrilha
             Case 2
