@@ -1,4 +1,4 @@
-''' <summary>Jobs 11, 12 and 13: export, import and print.</summary>
+''' <summary>Export, import and print.</summary>
 Public Class ArquivoTests
     Inherits Sessao
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 3 to 10, 15 and 21: opening, creating, saving, deleting and translating rules.</summary>
+''' <summary>Opening, creating, saving, deleting and translating rules.</summary>
 Public Class EditorTests
     Inherits Sessao
 

@@ -1,4 +1,4 @@
-''' <summary>Job 1: the start of the module, its access privilege and its end.</summary>
+''' <summary>The start of the module, its access privilege and its end.</summary>
 Public Class InicioTests
     Inherits Sessao
 
@@ -44,7 +44,7 @@ Public Class InicioTests
     End Sub
 End Class
 
-''' <summary>Job 1: a user without the access privilege, and one the module does not know.</summary>
+''' <summary>A user without the access privilege, and one the module does not know.</summary>
 Public Class InicioSemAcessoTests
     Inherits Sessao
 
@@ -70,7 +70,7 @@ Public Class InicioSemAcessoTests
     End Sub
 End Class
 
-''' <summary>Job 2: rules of the earlier version are converted at the first start.</summary>
+''' <summary>Rules of the earlier version are converted at the first start.</summary>
 Public Class ConversaoTests
     Inherits Sessao
 
@@ -91,7 +91,7 @@ Public Class ConversaoTests
     End Sub
 End Class
 
-''' <summary>Job 28: the lock after the minutes without input, and the login that unlocks it.</summary>
+''' <summary>The lock after the minutes without input, and the login that unlocks it.</summary>
 Public Class BloqueioTests
     Inherits Sessao
 

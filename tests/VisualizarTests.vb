@@ -1,4 +1,4 @@
-''' <summary>Jobs 14 and 16 to 27: find, the symbol dialogs and picklists, the LDR reference,
+''' <summary>Find, the symbol dialogs and picklists, the LDR reference,
 ''' preferences, help, about and the calculator.</summary>
 Public Class VisualizarTests
     Inherits Sessao
@@ -184,7 +184,7 @@ Public Class VisualizarTests
     End Sub
 End Class
 
-''' <summary>Job 24: the object code, shown when RSD is ON.</summary>
+''' <summary>The object code, shown when RSD is ON.</summary>
 Public Class CodigoObjetoTests
     Inherits Sessao
 
