@@ -556,10 +556,10 @@ ExportaRegra:
 
     Private Sub mnuArqImport_Click() Handles mnuArqImport.Click
 
-            'Check Privilege
-            If Not CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
-                Exit Sub
-            End If
+        'Check Privilege
+        If Not CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
+            Exit Sub
+        End If
 
         If fChkStatus() Then
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
@@ -571,45 +571,45 @@ ExportaRegra:
 
     Private Sub mnuArqImprimir_Click() Handles mnuArqImprimir.Click
 
-            'Check Privilege
-            If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
-                If lfEdicao Then
-                    If CR77Lib.oErr.CR_Msg(90, 36, "Aviso") = vbYes Then
-                        Call mnuArqsalvar_click()
-                    End If
+        'Check Privilege
+        If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_EDITAR, 0) Then
+            If lfEdicao Then
+                If CR77Lib.oErr.CR_Msg(90, 36, "Aviso") = vbYes Then
+                    Call mnuArqsalvar_click()
                 End If
-                f76RegraImpressao.Show(0, Nothing)
             End If
+            f76RegraImpressao.Show(0, Nothing)
+        End If
     End Sub
 
     Private Sub mnuArqNova_Click() Handles mnuArqNova.Click
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
-            'Check Privilege
-            If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_INCLUIR, 0) Then
-                If Not fChkStatus() Then Exit Sub
+        'Check Privilege
+        If CR77Lib.CR_f76ChecaUsrPriv(R_sPrivAcesso, CRSegMgr80.crEnumPrivilegios.CR_INCLUIR, 0) Then
+            If Not fChkStatus() Then Exit Sub
 
-                'limpa a tela de edição
-                Call sLimpaTela()
+            'limpa a tela de edição
+            Call sLimpaTela()
 
-                'Abre tela para definicao de Codigo e Descricao da regra
-                f76NovaRegra.Show(1, Nothing)
-                VBLibrary.VB6Methods.DoEvents6()
+            'Abre tela para definicao de Codigo e Descricao da regra
+            f76NovaRegra.Show(1, Nothing)
+            VBLibrary.VB6Methods.DoEvents6()
 
-                'se o codigo for aceito preenche as variaveis de nome, tipo da
-                'regra e permite a sua edicao
-                If R_sCodRegra <> "" Then
-                    lfLoading = True
-                    txtCodRegra.Text = R_sCodRegra
-                    txtNomeRegra.Text = R_sNomeRegra
-                    lblTipo.Caption = IIf((R_iTipo = 0), "Vinculado", "Independente")
-                    lfInclui = True
-                    Me.txtFonte.Enabled = True
-                    Call pTBSetArq(True)
-                    Call pTbSetEdit(True)
-                    lfLoading = False
-                End If
-
+            'se o codigo for aceito preenche as variaveis de nome, tipo da
+            'regra e permite a sua edicao
+            If R_sCodRegra <> "" Then
+                lfLoading = True
+                txtCodRegra.Text = R_sCodRegra
+                txtNomeRegra.Text = R_sNomeRegra
+                lblTipo.Caption = IIf((R_iTipo = 0), "Vinculado", "Independente")
+                lfInclui = True
+                Me.txtFonte.Enabled = True
+                Call pTBSetArq(True)
+                Call pTbSetEdit(True)
+                lfLoading = False
             End If
+
+        End If
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
